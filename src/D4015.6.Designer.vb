@@ -1,0 +1,54 @@
+Partial Class D4015
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CurrentAmbientTemptextbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents ENEqualizeCellsCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents EqualizeCellsCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents InputCurrentLimitKnobControl As DevComponents.Instrumentation.KnobControl
+    Friend WithEvents Label136 As System.Windows.Forms.Label
+    Public WithEvents InputCurrentLimitDecimalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents InputCurrentLimitHexTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+    Friend WithEvents Chart2 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents EnableRunningPlotCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents SuspendChargerCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Chart2ShowDialogueCheckbox As System.Windows.Forms.CheckBox
+    Friend WithEvents Chart2PrintButton As System.Windows.Forms.Button
+    Friend WithEvents Chart2PrintPreviewButton As System.Windows.Forms.Button
+    Friend WithEvents Chart2PageSetupButton As System.Windows.Forms.Button
+    Friend WithEvents SuperTabControlPanel1 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents ReadRegistercheckbox As System.Windows.Forms.CheckBox
+    Friend WithEvents Readdatatextbox As System.Windows.Forms.TextBox
+    Friend WithEvents Readregistertextbox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Writedatatextbox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Writeregistertextbox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Readregisterbutton As System.Windows.Forms.Button
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Writeregisterbutton As System.Windows.Forms.Button
+    Friend WithEvents SuperTabItem8 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents Label139 As System.Windows.Forms.Label
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents DegreeCentigradeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents DegreeDecimalTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents SMBAlertListComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UVCLActiveAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents IinLimitAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents gt2p8VCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents gt4p3VCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents gtVbatCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents VinOVLOCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TSDCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents NoRtCheckBox As System.Windows.Forms.CheckBox
+End Class

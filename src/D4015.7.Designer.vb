@@ -1,0 +1,49 @@
+Partial Class D4015
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OKtoChargeCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents CellCountErrorCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents DRVccCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents EqRequestedCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents MPPTEnCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ChargerEnabledCheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents QPrescaleHexTextBox As System.Windows.Forms.TextBox
+    Public WithEvents Q0EnableCheckBox As System.Windows.Forms.CheckBox
+    Public WithEvents Q100EnableCheckBox As System.Windows.Forms.CheckBox
+    Private WithEvents QDecimalTextBox As System.Windows.Forms.TextBox
+    Private WithEvents QHexTextBox As System.Windows.Forms.TextBox
+    Private WithEvents Q100LimitEnableCheckBox As System.Windows.Forms.CheckBox
+    Public WithEvents Q100LimitDecimalTextBox As System.Windows.Forms.TextBox
+    Private WithEvents Q100LimitHexTextBox As System.Windows.Forms.TextBox
+    Private WithEvents Q0LimitEnableCheckBox As System.Windows.Forms.CheckBox
+    Public WithEvents Q0LimitDecimalTextBox As System.Windows.Forms.TextBox
+    Private WithEvents Q0LimitHexTextBox As System.Windows.Forms.TextBox
+    Public WithEvents superTabControlPanel4 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents Chart2SaveButton As System.Windows.Forms.Button
+    Public WithEvents VinUVCLDecimalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents VinUVCLSettingKnobControl As DevComponents.Instrumentation.KnobControl
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents VinUVCLHexTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents T1T2line As System.Windows.Forms.Label
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents SaveNameDropdown As System.Windows.Forms.ComboBox
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents CVAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents CCAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents EqualizeChargeAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents AbsorbChargeAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ChargerSuspAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents PrechargeAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents NTCPauseCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents CCCVAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents CoverxAlertEnableCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents MaxChargeTimeAlertCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+End Class

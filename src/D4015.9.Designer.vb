@@ -1,0 +1,60 @@
+Partial Class D4015
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DummyIbatTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label186 As System.Windows.Forms.Label
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents Label189 As System.Windows.Forms.Label
+    Friend WithEvents Label190 As System.Windows.Forms.Label
+    Friend WithEvents Label191 As System.Windows.Forms.Label
+    Friend WithEvents Label163 As System.Windows.Forms.Label
+    Friend WithEvents DummyBSRTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label164 As System.Windows.Forms.Label
+    Friend WithEvents EnableDummyCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents DummyCHEMCELLTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents MakeTabInvisibleCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents NTCJumperComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents PlotIbatTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PlotVbatTextbox As System.Windows.Forms.TextBox
+    Friend WithEvents PlotTimeTextbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Public WithEvents LiFePO4RechargeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label192 As System.Windows.Forms.Label
+    Friend WithEvents LiFePO4RechargeHexTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LiFePO4RechargeKnobControl As DevComponents.Instrumentation.KnobControl
+    Friend WithEvents Label194 As System.Windows.Forms.Label
+    Friend WithEvents Label133 As System.Windows.Forms.Label
+    Friend WithEvents Label195 As System.Windows.Forms.Label
+    Friend WithEvents CellBSRTextBox As System.Windows.Forms.TextBox
+    Public WithEvents MaxChargeTimeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents MaxChargeTimeHexTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents MaxChargeTimeKnobControl As DevComponents.Instrumentation.KnobControl
+    Friend WithEvents Label193 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label153 As System.Windows.Forms.Label
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents Label199 As System.Windows.Forms.Label
+    Friend WithEvents SwitchingFreqTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label200 As System.Windows.Forms.Label
+    Friend WithEvents Label201 As System.Windows.Forms.Label
+    Friend WithEvents RccrefTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label202 As System.Windows.Forms.Label
+    Friend WithEvents Label203 As System.Windows.Forms.Label
+    Friend WithEvents RtTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label204 As System.Windows.Forms.Label
+    Friend WithEvents Label205 As System.Windows.Forms.Label
+    Friend WithEvents Label206 As System.Windows.Forms.Label
+    Friend WithEvents RuvclbottomTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label207 As System.Windows.Forms.Label
+
+End Class
