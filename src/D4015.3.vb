@@ -95,7 +95,7 @@ Partial Public Class D4015
                 ' This loop has no timeout. It spins until the reading reaches
                 ' MinimumValidINT_VCC, and DoEvents keeps the form responsive while it waits.
                 While CUShort(Convert.ToUInt16(strTemp, 16)) < MinimumValidINT_VCC
-                    strTemp = TransceiveViaBulkTransfer("fZ")
+                    strTemp = Strings.Right(TransceiveViaBulkTransfer("fZ"), 4)
                     Application.DoEvents()
                 End While
                 BoardError = False

@@ -109,8 +109,8 @@ Partial Public Class D4015
     ''' </summary>
     Private Function MakeNewExcelFile() As Boolean
         Try
-            ' Keeps the path up to the last backslash, which is the folder holding the executable.
-            Dim Executable As String = System.Reflection.Assembly.GetExecutingAssembly().Location.Remove(System.Reflection.Assembly.GetExecutingAssembly().Location.LastIndexOf("\"))
+            ' Keeps the path up to the last backslash or slash, which is the folder holding the executable.
+            Dim Executable As String = System.Reflection.Assembly.GetExecutingAssembly().Location.Remove(System.Reflection.Assembly.GetExecutingAssembly().Location.LastIndexOfAny("\/"))
             If System.IO.File.Exists(Executable & "\" & "template.xls") Then
 
                 If Not My.Computer.FileSystem.DirectoryExists(ExcelFilepath) Then

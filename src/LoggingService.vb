@@ -34,6 +34,19 @@ Public Class LoggingService
 
 #Region " Public Methods "
 
+    Public Enum EventSeverity
+        Crit_Err = 5
+    End Enum
+
+    Public Enum LogPriority
+        Debug = 0
+        [Error] = 5
+    End Enum
+
+    Public Sub WriteLog(ByVal message As String)
+        WriteLog(message, LogPriority.Debug)
+    End Sub
+
     Public Sub WriteLog(ByVal message As String, ByVal severity As Integer)
         Dim colMessage As New Text.StringBuilder()
         ' G1 keeps one significant digit; severity 12 prints as 1E+01.
