@@ -65,6 +65,7 @@ Public Class BoardWindowTests
         Assert.Equal("Lead-Acid Programmable", Eval(Function() Board.PanelEx1.Text))
         Assert.Equal("Cell Count = 6", Eval(Function() Board.PanelEx2.Text))
         Assert.False(Eval(Function() Board.superTabControl2.Tabs(2).Visible))
+        Run(Sub() Board.superTabControl2.SelectedTabIndex = 1)
         Assert.True(Eval(Function() Board.EqualizationGroupBox.Visible And Not Board.ENJeitaCheckBox.Visible))
         CloseWindows()
 

@@ -14,6 +14,7 @@ Public Module Ui
     Private Sub Start()
         If Parent IsNot Nothing Then Return
         Dim UiThread As New Thread(Sub()
+                                       AddHandler Application.ThreadException, Sub(sender, e) Console.WriteLine("UI thread: " & e.Exception.ToString)
                                        Dim Window As New Form With {.IsMdiContainer = True, .Size = New Size(1280, 1000)}
                                        AddHandler Window.Shown, Sub()
                                                                     Parent = Window
