@@ -300,15 +300,9 @@ Partial Public Class D4015
     ''' </summary>
     Public Sub RecoverCoulombLimits()
         Try
-            LastPrescaleValue = GetURegister(QCOUNT_PRESCALE_FACTOR)
-            QPrescaleDecimalTextBox.Text = LastPrescaleValue.ToString
-            QPrescaleHexTextBox.Text = LastPrescaleValue.ToString("X4")
-            LastQ0LimitValue = GetURegister(QCOUNT_LO_ALERT_LIMIT)
-            Q0LimitDecimalTextBox.Text = LastQ0LimitValue.ToString
-            Q0LimitHexTextBox.Text = LastQ0LimitValue.ToString("X4")
-            LastQ100LimitValue = GetURegister(QCOUNT_HI_ALERT_LIMIT)
-            Q100LimitDecimalTextBox.Text = LastQ100LimitValue.ToString
-            Q100LimitHexTextBox.Text = LastQ100LimitValue.ToString("X4")
+            LastPrescaleValue = CUShort(RecoverSetting(QPrescaleDecimalTextBox))
+            LastQ0LimitValue = CUShort(RecoverSetting(Q0LimitDecimalTextBox))
+            LastQ100LimitValue = CUShort(RecoverSetting(Q100LimitDecimalTextBox))
             Dim LimitEnables As UShort = GetURegister(EN_LIMIT_ALERTS)
             Q0LimitEnableCheckBox.Checked = (LimitEnables And qcount_low_alert_mask) <> 0
             Q100LimitEnableCheckBox.Checked = (LimitEnables And qcount_high_alert_mask) <> 0
