@@ -2654,8 +2654,7 @@ Partial Class D4015
         Me.Timer2.Interval = 100
         Me.Timer3.Interval = 1000
         Me.BackgroundWorker1.WorkerSupportsCancellation = True
-        Me.AutoScaleDimensions = New SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = AutoScaleMode.Font
+        Me.AutoScaleMode = AutoScaleMode.None
         Me.ClientSize = New Size(1010, 700)
         Me.Controls.Add(Me.superTabControl2)
         Me.Name = "D4015"

@@ -91,8 +91,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If dataLo > dataHi Then dataLo = 0 : dataHi = 1
             Lo = If(Double.IsNaN(Minimum), dataLo, Minimum)
             Hi = If(Double.IsNaN(Maximum), dataHi, Maximum)
+            ' Flat data gets a range of one around it, so its line stands clear of the axes
             If Hi <= Lo Then
-                If Double.IsNaN(Maximum) Then Hi = Lo + 1 Else Lo = Hi - 1
+                If Double.IsNaN(Maximum) AndAlso Double.IsNaN(Minimum) Then
+                    Lo -= 0.5 : Hi = Lo + 1
+                ElseIf Double.IsNaN(Maximum) Then
+                    Hi = Lo + 1
+                Else
+                    Lo = Hi - 1
+                End If
             End If
             If Interval > 0 Then
                 StepSize = Interval
