@@ -143,16 +143,10 @@ Public Class BoardWindowTests
     <Fact>
     Public Sub TheWorkbookTurnsLoggingOnAndTheFontFollowsTheSystem()
         Dim FileName As String = BoardFile()
-        Dim Serial As String = File.ReadAllLines(FileName).Last.Split("="c)(1)
-        Dim Folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "DC2039A")
-        Directory.CreateDirectory(Folder)
-        Dim Book As New SmartXLS.WorkBook
-        Book.read(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "template.xls"))
-        Book.setText(5, 1, "True")
-        Book.write(Path.Combine(Folder, "LTC4015, " & Serial & ".xls"))
+        SwitchOn(FileName, 5)
         Dim Board As D4015 = OpenBoard(FileName)
         Assert.True(Board.logging)
-        Dim Log As String = Directory.GetFiles(Folder, "LTC4015," & Serial & "*.log").Single
+        Dim Log As String = Directory.GetFiles(Path.GetDirectoryName(Workbook(Board)), "LTC4015," & Board.SerialNumber & "*.log").Single
         Assert.Contains("GUI started", File.ReadAllText(Log))
 
         Run(Sub() Board.Font = New Font("Serif", 20))

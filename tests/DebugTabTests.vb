@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The debug tab (job J12), shown by the workbook's B7.
 ''' </summary>
@@ -13,13 +11,7 @@ Public Class DebugTabTests
     ''' <summary>Opens a board whose workbook says True in B7, as a user turns the debug tab on.</summary>
     Private Shared Function OpenDebugBoard() As D4015
         Dim FileName As String = BoardFile()
-        Dim Serial As String = File.ReadAllLines(FileName).Last.Split("="c)(1)
-        Dim Folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "DC2039A")
-        Directory.CreateDirectory(Folder)
-        Dim Book As New SmartXLS.WorkBook
-        Book.read(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "template.xls"))
-        Book.setText(6, 1, "True")
-        Book.write(Path.Combine(Folder, "LTC4015, " & Serial & ".xls"))
+        SwitchOn(FileName, 6)
         Dim Board As D4015 = OpenBoard(FileName)
         Assert.True(Eval(Function() Board.superTabControl2.Tabs(7).Visible))
         Return Board

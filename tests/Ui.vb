@@ -99,6 +99,20 @@ Public Module Ui
         Return Board
     End Function
 
+    ''' <summary>
+    ''' Gives the board of a board file a workbook made from the template with True in column B of
+    ''' Row (5: logging, 6: the debug tab), as a user switches them on.
+    ''' </summary>
+    Public Sub SwitchOn(ByVal FileName As String, ByVal Row As Integer)
+        Dim Serial As String = File.ReadAllLines(FileName).Last.Split("="c)(1)
+        Dim Folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "DC2039A")
+        Directory.CreateDirectory(Folder)
+        Dim Book As New SmartXLS.WorkBook
+        Book.read(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "template.xls"))
+        Book.setText(Row, 1, "True")
+        Book.write(Path.Combine(Folder, "LTC4015, " & Serial & ".xls"))
+    End Sub
+
     Public Sub CloseWindows()
         Run(Sub()
                 For Each Child As Form In Parent.MdiChildren
