@@ -69,7 +69,7 @@ Public Class PlotAndWorkbookTests
                                     Return CInt((Board.Chart2.Series(0).Points(1).XValue - V0) / (Axis.PixelPositionToValue(1000) - V0) * 1000)
                                 End Function)
         Raise(Board.Chart2, "Click", New MouseEventArgs(MouseButtons.Left, 1, X, 50, 0))
-        Dim Seconds As Integer = CInt(Math.Floor(CDbl(Board.SaveVector.Rows(1)(0)) * 86400))
+        Dim Seconds As Integer = CInt(Math.Floor(TimeSpan.FromDays(CDbl(Board.SaveVector.Rows(1)(0))).TotalSeconds))
         Assert.Equal("00:00:" & Seconds.ToString("00"), Eval(Function() Board.PlotTimeTextbox.Text))
         Assert.Equal("12.000", Eval(Function() Board.PlotVbatTextbox.Text))
         Assert.Equal("1.000", Eval(Function() Board.PlotIbatTextBox.Text))

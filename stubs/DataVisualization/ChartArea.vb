@@ -1,31 +1,37 @@
 ' Stands in for System.Windows.Forms.DataVisualization charting: chart areas and their axes (Mono's throws NotImplementedException).
 Namespace System.Windows.Forms.DataVisualization.Charting
 
-    Public Class ChartAreaCollection
+    ' The named parts of a chart (chart areas, series), found in their collections by index or name.
+    Public MustInherit Class ChartNamedElement
+        Friend Owner As Chart
+        Public Property Name As String
+    End Class
+
+    Public Class ChartNamedElementCollection(Of T As ChartNamedElement)
         Private ReadOnly owner As Chart
-        Private ReadOnly list As New List(Of ChartArea)
+        Private ReadOnly list As New List(Of T)
 
         Friend Sub New(owner As Chart)
             Me.owner = owner
         End Sub
 
-        Public Sub Add(area As ChartArea)
-            area.Owner = owner
-            list.Add(area)
+        Public Sub Add(item As T)
+            item.Owner = owner
+            list.Add(item)
             owner.Invalidate()
         End Sub
 
-        Default Public ReadOnly Property Item(index As Integer) As ChartArea
+        Default Public ReadOnly Property Item(index As Integer) As T
             Get
                 Return list(index)
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(name As String) As ChartArea
+        Default Public ReadOnly Property Item(name As String) As T
             Get
-                Dim area = list.Find(Function(a) a.Name = name)
-                If area Is Nothing Then Throw New ArgumentException("No chart area named " & name)
-                Return area
+                Dim found = list.Find(Function(i) i.Name = name)
+                If found Is Nothing Then Throw New ArgumentException("Nothing named " & name)
+                Return found
             End Get
         End Property
 
@@ -41,8 +47,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
     End Class
 
+    Public Class ChartAreaCollection
+        Inherits ChartNamedElementCollection(Of ChartArea)
+
+        Friend Sub New(owner As Chart)
+            MyBase.New(owner)
+        End Sub
+    End Class
+
     Public Class ChartArea
-        Friend Owner As Chart
+        Inherits ChartNamedElement
 
         Public Sub New(name As String)
             Me.Name = name
@@ -51,7 +65,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             AxisY2 = New Axis(Me, 2)
         End Sub
 
-        Public Property Name As String
         Public ReadOnly Property AxisX As Axis
         Public ReadOnly Property AxisY As Axis
         Public ReadOnly Property AxisY2 As Axis

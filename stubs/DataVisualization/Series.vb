@@ -12,54 +12,21 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Class SeriesCollection
-        Private ReadOnly owner As Chart
-        Private ReadOnly list As New List(Of Series)
+        Inherits ChartNamedElementCollection(Of Series)
 
         Friend Sub New(owner As Chart)
-            Me.owner = owner
-        End Sub
-
-        Public Sub Add(series As Series)
-            series.Owner = owner
-            list.Add(series)
-            owner.Invalidate()
-        End Sub
-
-        Default Public ReadOnly Property Item(index As Integer) As Series
-            Get
-                Return list(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(name As String) As Series
-            Get
-                Dim series = list.Find(Function(s) s.Name = name)
-                If series Is Nothing Then Throw New ArgumentException("No series named " & name)
-                Return series
-            End Get
-        End Property
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return list.Count
-            End Get
-        End Property
-
-        Public Sub Clear()
-            list.Clear()
-            owner.Invalidate()
+            MyBase.New(owner)
         End Sub
     End Class
 
     Public Class Series
-        Friend Owner As Chart
+        Inherits ChartNamedElement
 
         Public Sub New(name As String)
             Me.Name = name
             Points = New DataPointCollection(Me)
         End Sub
 
-        Public Property Name As String
         Public Property ChartType As SeriesChartType
         Public Property Color As Color
         Public Property BorderWidth As Integer = 1
