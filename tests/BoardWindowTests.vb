@@ -154,4 +154,15 @@ Public Class BoardWindowTests
         Assert.Equal(SystemFonts.IconTitleFont, Eval(Function() Board.Font))
     End Sub
 
+    <Fact>
+    Public Sub TheQuickStartGuideGoesThroughShell32()
+        Dim FileName As String = BoardFile()
+        SwitchOn(FileName, 5)
+        Dim Board As D4015 = OpenBoard(FileName)
+        Run(Sub() Board.cmdQSView.PerformClick())
+        ' shell32 does not exist here: the call's failure is caught and logged
+        Dim Log As String = Directory.GetFiles(Path.GetDirectoryName(Workbook(Board)), "LTC4015," & Board.SerialNumber & "*.log").Single
+        Assert.Contains("From 'cmdQSView_Click'", File.ReadAllText(Log))
+    End Sub
+
 End Class
