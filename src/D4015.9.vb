@@ -89,8 +89,9 @@ Partial Public Class D4015
             If Scale = 0 Then Return 0
             Value = Min(Max(Value, MinValue), MaxValue)
             Dim Code As Integer = CInt(Min(CDec(FieldMax), Max(0D, Round((Value - Offset) / Scale, MidpointRounding.AwayFromZero))))
-            If ValueOf(Code) > MaxValue AndAlso Code > 0 Then Code -= 1
-            If ValueOf(Code) < MinValue AndAlso Code < FieldMax Then Code += 1
+            ' Within a thousandth of a step: a range end on a code stays reachable despite the scale's rounding
+            If ValueOf(Code) - MaxValue > Scale / 1000 AndAlso Code > 0 Then Code -= 1
+            If MinValue - ValueOf(Code) > Scale / 1000 AndAlso Code < FieldMax Then Code += 1
             Return Code
         End Function
     End Class

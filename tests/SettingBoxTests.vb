@@ -80,6 +80,10 @@ Public Class SettingBoxTests
         Type(Board.VbatHiAlertLimitDecimalTextBox, "9")
         Assert.Equal(&H5B6DUS, Register(Board, "02"))
         Assert.Equal("4.5000", Eval(Function() Board.VbatHiAlertLimitDecimalTextBox.Text))
+        ' 35 V, VIN's limit, falls exactly on code 52F6
+        Type(Board.VinHiAlertLimitDecimalTextBox, "40")
+        Assert.Equal(&H52F6US, Register(Board, "04"))
+        Assert.Equal("35.000", Eval(Function() Board.VinHiAlertLimitDecimalTextBox.Text))
     End Sub
 
     <Fact>
