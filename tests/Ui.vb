@@ -26,6 +26,11 @@ Public Module Ui
         UiThread.IsBackground = True
         UiThread.Start()
         Started.WaitOne()
+        ' ends the message loop before the runner unloads the tests' domain (Mono can crash unloading a live one)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                            Parent.BeginInvoke(New Action(AddressOf Application.ExitThread))
+                                                            UiThread.Join(10000)
+                                                        End Sub
     End Sub
 
     Public Function Eval(Of T)(ByVal Fn As Func(Of T)) As T
