@@ -70,6 +70,7 @@ Partial Public Class D4015
                 BoardError = True
                 MessageBox.Show("Could not indentify demo board!", "Startup error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.Close()
+                Exit Sub
             End If
             Reload()
         Catch ex As Exception
@@ -103,9 +104,11 @@ Partial Public Class D4015
 
             SendViaBulkTransfer("F")
 
-            ' This waits with no timeout for the board to answer "Restart" after the "F" command.
-            ' It sleeps 20 ms per poll and blocks the UI thread meanwhile.
+            ' This waits up to 10 s for the board to answer "Restart" after the "F" command. It
+            ' sleeps 20 ms per poll and blocks the UI thread meanwhile; no answer ends Reload.
+            Dim RestartDeadline As Date = Date.Now.AddSeconds(10)
             While Not TransceiveViaBulkTransfer("Z").Equals("Restart")
+                If Date.Now > RestartDeadline Then Throw New TimeoutException("The board did not answer ""Restart"".")
                 Thread.Sleep(20)
             End While
 
@@ -114,6 +117,7 @@ Partial Public Class D4015
                     MessageBox.Show("Could not create Excel workbook for demo board serial number: " & SerialNumber, "Warning", MessageBoxButtons.OK)
                     BoardError = True
                     Me.Close()
+                    Exit Sub
                 End If
 
                 LoadSavedConfiguration(False)
@@ -168,6 +172,7 @@ Partial Public Class D4015
                 Dim innerMessage As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
                 MyLog.WriteLog("From 'Reload': " & innerMessage, 5)
             End If
+            MessageBox.Show("Could not start demo board " & SerialNumber & ": " & ex.Message, "Startup error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 #End Region

@@ -30,8 +30,8 @@ Partial Public Class D4015
     ''' <summary>
     ''' This reads the packed chemistry and cell register, or the dummy text, runs the matching
     ''' setup and validates the cell count. Only with no board or configuration error does it start
-    ''' the plots, measurement and ambient temperature readout. Any exception is logged only when
-    ''' logging is on and otherwise dropped, and the remaining steps are skipped.
+    ''' the plots, measurement and ambient temperature readout. Any exception is logged when logging
+    ''' is on and shown in a message, and the remaining steps are skipped.
     ''' </summary>
     Private Sub ConfigureSystem()
         Try
@@ -193,15 +193,16 @@ Partial Public Class D4015
                     ' The ratio register divided by OnePointTwoVFullScale gives r =
                     ' NTC_THERM/(NTC_THERM+Rbias), and r/(1-r) turns it into NTC_THERM/Rbias.
                     ' Example: r = 0.5 gives 1.0, the thermistor equal to the bias resistor, and r
-                    ' = 0.25 gives 0.333. r = 1 divides a Decimal by zero and throws into the
-                    ' Catch.
-                    Dim NtcR As Decimal = NtcI / (1 - NtcI)   'The input jumper's value should be NTC_RATIO = NTC_THERM/(NTC_THERM+Rbias) 
-                    ' This inverts the curve fit NtcR^(-c) = a + b*T, so T = (NtcR^(-c) - a)/b,
-                    ' rounded to one decimal. With NtcR = 1 the power is 1 whatever c is, so T =
-                    ' (1 - a)/b. The ^ operator works in Double, so the Decimals are converted
-                    ' before the power.
-                    Me.CurrentAmbientTemptextbox.Text = Math.Round(((NtcR ^ (-c)) - a) / b, 1).ToString("F1")
-                    Update_CurrentAmbientTemptextbox()
+                    ' = 0.25 gives 0.333. r = 1 (an open thermistor) gives no temperature.
+                    If NtcI < 1 Then
+                        Dim NtcR As Decimal = NtcI / (1 - NtcI)   'The input jumper's value should be NTC_RATIO = NTC_THERM/(NTC_THERM+Rbias) 
+                        ' This inverts the curve fit NtcR^(-c) = a + b*T, so T = (NtcR^(-c) - a)/b,
+                        ' rounded to one decimal. With NtcR = 1 the power is 1 whatever c is, so T =
+                        ' (1 - a)/b. The ^ operator works in Double, so the Decimals are converted
+                        ' before the power.
+                        Me.CurrentAmbientTemptextbox.Text = Math.Round(((NtcR ^ (-c)) - a) / b, 1).ToString("F1")
+                        Update_CurrentAmbientTemptextbox()
+                    End If
                     If Not MeasurementSystemOn Then ForceMeasurementSystemtobeOff()
                 End If
                 KeepMonitorActive()
@@ -226,6 +227,7 @@ Partial Public Class D4015
                 Dim st = ex.StackTrace
                 MyLog.WriteLog("From 'ConfigureSystem': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
             End If
+            MessageBox.Show("Could not configure demo board " & SerialNumber & ": " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

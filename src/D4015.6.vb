@@ -211,7 +211,7 @@ Partial Public Class D4015
                 CurrentDashboard.DigitalChargeCurrentMinValue = -9.999
                 CurrentDashboard.DigitalChargeCurrentMaxValue = 9.999
               ElseIf CurrentDashboard.DigitalChargeCurrentValue < 9.5 Then
-                CurrentDashboard.DigitalChargeCurrentValue = Round(CurrentDashboard.DigitalChargeCurrentValue, 2)
+                CurrentDashboard.DigitalChargeCurrentValue = Round(CurrentDashboard.DigitalChargeCurrentValue, 3)
                 CurrentDashboard.DigitalChargeCurrentNumberOfDigits = 5
                 CurrentDashboard.DigitalChargeCurrentNumberOfDecimals = 3
                 CurrentDashboard.DigitalChargeCurrentMinValue = 0
@@ -484,14 +484,14 @@ Partial Public Class D4015
                     End If
 
                     ' The NTC ratio is always read from the register, even in dummy mode. If it
-                    ' equals OnePointTwoVFullScale, 1 − NTCVdac is zero, the Decimal division
-                    ' throws, and the pass ends with no result.
+                    ' reaches OnePointTwoVFullScale (an open thermistor), there is no temperature
+                    ' and the gauge value stays 0.
                     Dim NTCVdac As Decimal = (CDec(GetSRegister(NTC_RATIO))) / OnePointTwoVFullScale
 
                     ' The divider ratio r/(1−r) is raised to −c, then offset by a and scaled by b.
                     ' CInt rounds to the nearest whole number, with halves going to the even
                     ' value.
-                    CurrentDashboard.DashboardNTCGaugeLinearScales0Pointers0Value = CInt((((NTCVdac / (1 - NTCVdac)) ^ (-c)) - a) / b)
+                    If NTCVdac < 1 Then CurrentDashboard.DashboardNTCGaugeLinearScales0Pointers0Value = CInt((((NTCVdac / (1 - NTCVdac)) ^ (-c)) - a) / b)
 
                     If EnableDummyCheckBox.Checked Then
                       CurrentDashboard.DashboarddieGaugeLinearScales0Pointers0Value = CInt(DummyDieTempTextBox.Text)

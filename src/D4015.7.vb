@@ -19,8 +19,8 @@ Partial Public Class D4015
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            ' Timer1 is restarted only at the end of this block. A cancelled run, or any exception
-            ' before that point, leaves polling stopped.
+            ' Timer1 is restarted at the end of this block, or in the Catch. A cancelled run leaves
+            ' polling stopped.
             If Not e.Cancelled Then
                 ' If the worker threw, reading e.Result rethrows that exception, and it lands in
                 ' the catch below.
@@ -101,8 +101,8 @@ Partial Public Class D4015
                 DigitalVsysVoltage.Value = dashboardData.DigitalVsysVoltageValue
 
                 ' Dashboard ISYS
-                DigitalSYSCurrent.MinValue = dashboardData.DigitalVsysVoltageMinValue
-                DigitalSYSCurrent.MaxValue = dashboardData.DigitalVsysVoltageMaxValue
+                DigitalSYSCurrent.MinValue = dashboardData.DigitalSYSCurrentMinValue
+                DigitalSYSCurrent.MaxValue = dashboardData.DigitalSYSCurrentMaxValue
                 DigitalSYSCurrent.NumberOfDigits = dashboardData.DigitalSYSCurrentNumberOfDigits
                 DigitalSYSCurrent.NumberOfDecimals = dashboardData.DigitalSYSCurrentNumberOfDecimals
                 DigitalSYSCurrent.Value = dashboardData.DigitalSYSCurrentValue
@@ -137,7 +137,7 @@ Partial Public Class D4015
                 Dim TotalPointerOffsetValue As Decimal = CDec(DashboardVBATGauge.CircularScales(0).Pointers("RedPointer").Value)
                 If Chemistry = 1 Then
                     ' CDec throws if the delta box holds non-numeric text, which ends this pass
-                    ' before the timer restart. The yellow pointer is the red value plus the
+                    ' in the Catch. The yellow pointer is the red value plus the
                     ' absorb delta, capped at 4.2 times CellCount. For example, with red at 12.6,
                     ' 3 cells and a 0.5 delta, it is Min(12.6, 13.1) = 12.6.
                     TotalPointerOffsetValue = Decimal.Add(TotalPointerOffsetValue, CDec(VabsorbDeltaTextBox.Text))
@@ -206,6 +206,7 @@ Partial Public Class D4015
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
                 MyLog.WriteLog("From 'BackgroundWorker1_RunWorkerCompleted': " + message, 5)
             End If
+            Timer1.Start()
 
         End Try
     End Sub

@@ -49,8 +49,7 @@ Public Class LoggingService
 
     Public Sub WriteLog(ByVal message As String, ByVal severity As Integer)
         Dim colMessage As New Text.StringBuilder()
-        ' G1 keeps one significant digit; severity 12 prints as 1E+01.
-        colMessage.AppendLine("Severity=" & severity.ToString("G1") & " **********************************************************************")
+        colMessage.AppendLine("Severity=" & severity.ToString() & " **********************************************************************")
         colMessage.AppendLine("Date: " & System.DateTime.Now.ToString())
         colMessage.AppendLine("Message: " & message)
         colMessage.AppendLine(String.Empty)

@@ -200,8 +200,9 @@ Public Class QWizard
             End Select
 
             If e.Handled Then
-                ' Unparsable text reverts to the last committed value.
-                If (Integer.TryParse(BatterymAHrTextBox.Text, temp) <> True) Then
+                ' Unparsable text reverts to the last committed value; committed text such as
+                ' "2,000.00" parses as 2000.
+                If (Integer.TryParse(BatterymAHrTextBox.Text, Globalization.NumberStyles.Number, Nothing, temp) <> True) Then
                     BatterymAHrTextBox.Text = Bossform.OldBatterymAHrtextbox
                 Else
                     ' A step that would go below zero is dropped, not clamped: 500 with Down stays

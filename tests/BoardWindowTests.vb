@@ -30,6 +30,8 @@ Public Class BoardWindowTests
         Assert.True(WaitFor(Function() Math.Abs(CType(Board.DashboardDigVBATGauge.GaugeItems("NumericIndicator1"), DevComponents.Instrumentation.NumericIndicator).Value - 12.0) < 0.01))
         Assert.Equal(15.0, Indicator(Board.DashboardDigVINGauge), 2)
         Assert.Equal(1.0, Indicator(Board.DashboardIBATGauge), 2)
+        ' the system current readout keeps its own range, not the VSYS readout's 49.99
+        Assert.Equal(9.999, Eval(Function() CType(Board.DashboardISYSGauge.GaugeItems("NumericIndicator1"), DevComponents.Instrumentation.NumericIndicator).MaxValue))
         Assert.Equal("CC-CV charging", Eval(Function() Board.ChargerStatePanelEx.Text))
         Assert.Equal("Constant Current (CC)", Eval(Function() Board.ChargerStatusPanelEx.Text))
         Assert.True(Eval(Function() Board.ChargerEnabledCheckBox.Checked And Not Board.TSDCheckBox.Checked))
@@ -40,6 +42,9 @@ Public Class BoardWindowTests
     <Fact>
     Public Sub ANameWithoutACommaIsNotABoard()
         Environment.SetEnvironmentVariable("DC2039A_BOARD_FILE", BoardFile())
+        ' the workbook a board of no device and no serial would get
+        Dim NoBoardsBook As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "DC2039A", ", .xls")
+        File.Delete(NoBoardsBook)
         Dim Board As D4015 = Nothing
         Post(Sub()
                  Board = New D4015(WinUsbDevice.FindDevices()(0)) With {.Name = "LTC4015", .MdiParent = Parent}
@@ -47,6 +52,14 @@ Public Class BoardWindowTests
              End Sub)
         Assert.Contains("Could not indentify demo board!", CloseMessageBox())
         Assert.True(WaitFor(Function() Board.IsDisposed OrElse Not Board.Visible))
+        Assert.False(File.Exists(NoBoardsBook))
+    End Sub
+
+    <Fact>
+    Public Sub ABoardThatCannotBeOpenedIsReported()
+        Environment.SetEnvironmentVariable("DC2039A_BOARD_FILE", BoardFile("INTVcc="))
+        Post(Sub() Program.OpenBoards(Parent))
+        Assert.Contains("Could not start demo board", CloseMessageBox())
     End Sub
 
     <Fact>
@@ -118,10 +131,10 @@ Public Class BoardWindowTests
         Dim Board As D4015 = OpenBoard()
         Dim Wizard As QWizard = OpenWizard(Board)
         Click(Wizard, "buttonNext")
-        Run(Sub()
-                Wizard.BatterymAHrTextBox.Text = "2000"
-                Wizard.BatterySoCTextBox.Text = "75"
-            End Sub)
+        ' a committed capacity ("1,000.00") steps up by 1 Ah
+        Type(Wizard.BatterymAHrTextBox, "1000")
+        Raise(Wizard.BatterymAHrTextBox, "KeyDown", New KeyEventArgs(Keys.Up))
+        Run(Sub() Wizard.BatterySoCTextBox.Text = "75")
         Click(Wizard, "buttonFinish")
         Assert.True(WaitFor(Function() Wizard.IsDisposed))
         Assert.NotEqual(0, Register(Board, "14") And &H4)           'ENQCount

@@ -32,6 +32,22 @@ Public Class DebugTabTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptiedDummyBoxDoesNotStopThePoll()
+        Dim Board As D4015 = OpenDebugBoard()
+        Run(Sub() Board.Timer1.Stop())
+        Assert.True(WaitFor(Function() Not Board.BackgroundWorker1.IsBusy))
+        Run(Sub()
+                Board.Timer1.Stop()
+                Board.EnableDummyCheckBox.Checked = True
+            End Sub)
+        ' the pass of the emptied box fails; then only the timer's poll can show the new value
+        Type(Board.DummyVinTextBox, "")
+        Assert.True(WaitFor(Function() Not Board.BackgroundWorker1.IsBusy))
+        Run(Sub() Board.DummyVinTextBox.Text = "20.5")
+        Assert.True(WaitFor(Function() CType(Board.DashboardDigVINGauge.GaugeItems("NumericIndicator1"), DevComponents.Instrumentation.NumericIndicator).Value = 20.5))
+    End Sub
+
+    <Fact>
     Public Sub ARadioPairReconfiguresToThatChemistryAndCount()
         Dim Board As D4015 = OpenDebugBoard()
         Run(Sub() Board.EnableDummyCheckBox.Checked = True)
