@@ -5,7 +5,7 @@ Imports System.Text
 Imports System.Threading
 
 ''' <summary>
-''' Alerts, e-mail and the BSR snapshot (jobs J10, J11).
+''' Alerts, e-mail and the BSR snapshot.
 ''' </summary>
 Public Class AlertTests
     Implements IDisposable

@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 Imports WinUSBAccess.WinUSBAccess
 
 ''' <summary>
-''' The board window opened on the simulated board as Sub Main opens it (jobs J1-J3, J5-J7, J14).
+''' The board window opened on the simulated board as Sub Main opens it.
 ''' </summary>
 Public Class BoardWindowTests
     Implements IDisposable

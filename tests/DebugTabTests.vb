@@ -1,5 +1,5 @@
 ''' <summary>
-''' The debug tab (job J12), shown by the workbook's B7.
+''' The debug tab, shown by the workbook's B7.
 ''' </summary>
 Public Class DebugTabTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The running plot, its save to the board's workbook and the stored configurations (jobs J8, J9).
+''' The running plot, its save to the board's workbook and the stored configurations.
 ''' </summary>
 Public Class PlotAndWorkbookTests
     Implements IDisposable

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The setting text boxes (job J4): typed values and keys reach the board's registers, on the
+''' The setting text boxes: typed values and keys reach the board's registers, on the
 ''' default board (Li-ion, 3 cells, Rich 4 mOhm).
 ''' </summary>
 Public Class SettingBoxTests

@@ -921,4 +921,97 @@ Partial Public Class D4015
         End Try
     End Sub
 
+    '****************************** PbAcid ********************************
+    '
+
+    ''' <summary>
+    ''' Switches the form to lead-acid charging. Any exception is logged only when logging is on and
+    ''' is otherwise swallowed, leaving the steps before the failure applied.
+    ''' </summary>
+    Private Sub SetupPbAcidProgrammable()
+        Try
+            EnCoverxterminationCheckBox.Visible = False
+            ' Hidden by position, so reordering the tabs changes which tab this hides.
+            superTabControl2.Tabs(2).Visible = False
+
+            '******** Charge Control Tab ********
+            '
+            EnableChargeControlGroup()
+            '
+            '******* Charge Termination Tab ********
+            '
+            TerminationGroupBox.Width = 144
+            TerminationGroupBox.Text = "Absorb Only Termination"
+            EnableChargeTerminationGroup()
+            '
+            '******* Coverx Group ********
+            '
+            CoverxVisible()
+            '
+            EnableCoverx()
+            '
+            MaxCVTimeInvisible()
+            MaxChargeTimeInvisible()
+            '
+            '******* Absorption Group ********
+            '
+            AbsorptionGroupBox.Visible = True
+            EnableAbsorptionGroup()
+            AbsorptionGroupBox.Text = "Lead-Acid Charge Absorption"
+            '
+            '******* Equalization Group ********
+            '
+            EqualizationGroupBox.Visible = True
+            EnableEqualizationGroup()
+            '
+            ENPbAcidTempcompCheckBox.Visible = True
+            ENEqualizeCellsCheckBox.Visible = True
+            ENPbAcidTempcompCheckBox.Enabled = True
+            EqualizeCellsCheckBox.Visible = True
+            '
+            ENJeitaCheckBox.Visible = False
+            '
+            '******* Limits and Alerts Group ********
+            '
+            LiFePO4RechargeInvisible()
+
+            '******************** Restore Tabs ********************
+            '
+            VbatDivider = VbatPbAcidDivider
+            ' These limits are set before the tabs are restored below.
+            VbatHighMax = 2.6
+            VbatHighMin = 0
+            LastVbatHiAlertLimit = 2.6
+            VbatLowMax = 2.6
+            VbatLowMin = 0
+            LastVBatLoAlertLimit = 0
+            '
+            BSRHighMax = BSRHighMax / 1.5
+            LastBSRHiAlertLimit = LastBSRHiAlertLimit / 1.5
+            BSRTextBox.Text = BSRHighMax.ToString("F1")
+            DashboardVBATGauge.CircularScales(0).Pointers("YellowPointer").Visible = True
+            DashboardVBATGauge.CircularScales(0).Pointers("BluePointer").Visible = True
+
+            RecoverGUIConfigurationTab()
+            RecoverChargeSettingsTab()
+            RecoverSystemSettingsTab()
+            RecoverLimitsandAlertsTab()
+            '
+            AbsorbChargeAlertCheckBox.Enabled = True
+            PrechargeAlertCheckBox.Enabled = False
+            NTCPauseCheckBox.Enabled = False
+            TimerTermAlertCheckBox.Enabled = False
+            CoverxAlertEnableCheckBox.Enabled = False
+            MaxChargeTimeAlertCheckBox.Enabled = False
+
+            If logging Then MyLog.WriteLog("LTC4015, " & SerialNumber & " 'SetupPbAcidProgrammable' completed successfully.", LoggingService.LogPriority.Debug)
+
+        Catch ex As Exception
+            If logging Then
+                Dim ExceptionMessage As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
+                MyLog.WriteLog("From 'SetupPbAcidProgrammable': " & ExceptionMessage, LoggingService.LogPriority.Error)
+            End If
+        End Try
+    End Sub
+
 End Class
