@@ -222,10 +222,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'ConfigureSystem' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'ConfigureSystem': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'ConfigureSystem': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
             MessageBox.Show("Could not configure demo board " & SerialNumber & ": " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -315,10 +312,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupLiIonProgrammable' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupLiIonProgrammable': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupLiIonProgrammable': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub
@@ -396,10 +390,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupLiIon42VFixed' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupLiIon42VFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupLiIon42VFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub
@@ -473,10 +464,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupLiIon41VFixed' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupLiIon41VFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupLiIon41VFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub
@@ -550,10 +538,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupLiIon40VFixed' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupLiIon40VFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupLiIon40VFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub
@@ -645,10 +630,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupLiFePO4Programmable' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupLiFePO4Programmable': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupLiFePO4Programmable': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub
@@ -727,10 +709,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupLiFePO4FixedFast' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupLiFePO4FixedFast': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupLiFePO4FixedFast': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub
@@ -809,10 +788,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupLiFePO4FixedStandard' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupLiFePO4FixedStandard': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupLiFePO4FixedStandard': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub
@@ -913,10 +889,7 @@ Partial Public Class D4015
             If logging Then MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'SetupPbAcidFixed' completed successfully.")
         Catch ex As Exception
             If logging Then
-                Dim im = ex.Message
-                Dim ii = ex.InnerException
-                Dim st = ex.StackTrace
-                MyLog.WriteLog("From 'SetupPbAcidFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", im, ii, st), LoggingService.EventSeverity.Crit_Err)
+                MyLog.WriteLog("From 'SetupPbAcidFixed': " & String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace), LoggingService.EventSeverity.Crit_Err)
             End If
         End Try
     End Sub

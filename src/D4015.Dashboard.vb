@@ -204,7 +204,7 @@ Partial Public Class D4015
             ' Exceptions are recorded only when logging is set.
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'BackgroundWorker1_RunWorkerCompleted': " + message, 5)
+                MyLog.WriteLog("From 'BackgroundWorker1_RunWorkerCompleted': " + message, LoggingService.LogPriority.Error)
             End If
             Timer1.Start()
 
@@ -221,7 +221,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_MouseClick': " + message, 5)
+                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_MouseClick': " + message, LoggingService.LogPriority.Error)
             End If
 
         End Try
@@ -233,7 +233,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_Enter': " + message, 5)
+                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_Enter': " + message, LoggingService.LogPriority.Error)
             End If
 
         End Try
@@ -367,7 +367,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_KeyDown': " + message, 5)
+                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_KeyDown': " + message, LoggingService.LogPriority.Error)
             End If
 
         End Try
@@ -394,7 +394,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_keypress': " + message, 5)
+                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_keypress': " + message, LoggingService.LogPriority.Error)
             End If
 
         End Try
@@ -411,7 +411,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_Leave': " + message, 5)
+                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_Leave': " + message, LoggingService.LogPriority.Error)
             End If
 
         End Try
@@ -450,7 +450,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'Update_CurrentAmbientTemptextbox': " + message, 5)
+                MyLog.WriteLog("From 'Update_CurrentAmbientTemptextbox': " + message, LoggingService.LogPriority.Error)
             End If
 
         End Try

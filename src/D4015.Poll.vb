@@ -519,7 +519,7 @@ Partial Public Class D4015
       ' and e.Result stays unset either way.
       If logging Then
         Dim exstring As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-        MyLog.WriteLog("From 'BackgroundWorker1_DoWork': " + exstring, 5)
+        MyLog.WriteLog("From 'BackgroundWorker1_DoWork': " + exstring, LoggingService.LogPriority.Error)
       End If
     End Try
 

@@ -29,7 +29,7 @@ Partial Public Class D4015
             ' While logging is off, exceptions caught here are dropped with no message.
             If logging = True Then
                 Dim innerMessage As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'New'(PassedDevice): " & innerMessage, 5)
+                MyLog.WriteLog("From 'New'(PassedDevice): " & innerMessage, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -41,7 +41,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging = True Then
                 Dim innerMessage As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'New'(PassedDevice,PassedClientPipename): " & innerMessage, 5)
+                MyLog.WriteLog("From 'New'(PassedDevice,PassedClientPipename): " & innerMessage, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging = True Then
                 Dim innerMessage As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'D4015_Load': " & innerMessage, 5)
+                MyLog.WriteLog("From 'D4015_Load': " & innerMessage, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -143,7 +143,7 @@ Partial Public Class D4015
             If Boolean.TryParse(ReadExcelCellString(5, 1, 0), enableLogging) = True Then
                 If enableLogging = True Then
                     MyLog = New LoggingService(ExcelFilepath, Device & "," & SerialNumber)
-                    MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " GUI started", 0)
+                    MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " GUI started", LoggingService.LogPriority.Debug)
                     logging = True
                 Else
                     MyLog = Nothing
@@ -165,12 +165,12 @@ Partial Public Class D4015
             ' Polling starts only after the indicators are bound and ConfigureSystem has run.
             Timer1.Enabled = True
             If logging = True Then
-                MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'Reload' completed successfully.", 0)
+                MyLog.WriteLog("OBDEREN4015, " & SerialNumber & " 'Reload' completed successfully.", LoggingService.LogPriority.Debug)
             End If
         Catch ex As Exception
             If logging = True Then
                 Dim innerMessage As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'Reload': " & innerMessage, 5)
+                MyLog.WriteLog("From 'Reload': " & innerMessage, LoggingService.LogPriority.Error)
             End If
             MessageBox.Show("Could not start demo board " & SerialNumber & ": " & ex.Message, "Startup error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

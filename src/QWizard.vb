@@ -32,7 +32,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'QWizardHolder_Load': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'QWizardHolder_Load': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -83,7 +83,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'Wizard1_FinishButtonClick': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'Wizard1_FinishButtonClick': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -101,7 +101,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'Wizard1_CancelButtonClick': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'Wizard1_CancelButtonClick': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -115,7 +115,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'WizardPage2_Enter': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'WizardPage2_Enter': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -130,7 +130,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_MouseClick': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_MouseClick': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -142,7 +142,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_GotFocus': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_GotFocus': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -222,7 +222,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_KeyDown': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_KeyDown': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -238,7 +238,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_KeyPress': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_KeyPress': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -254,7 +254,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_Leave': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_Leave': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -270,7 +270,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'Update_BatterymAHrTextBox': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'Update_BatterymAHrTextBox': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -287,7 +287,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox)_MouseClick': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox)_MouseClick': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -299,7 +299,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_GotFocus': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_GotFocus': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -374,7 +374,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_KeyDown': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_KeyDown': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -394,7 +394,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_KeyPress': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_KeyPress': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -411,7 +411,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_Leave': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_Leave': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -426,7 +426,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'Update_BatterySoCTextBox': " & Msg, 5)
+                Bossform.MyLog.WriteLog("From 'Update_BatterySoCTextBox': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
