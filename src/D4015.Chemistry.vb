@@ -55,8 +55,8 @@ Partial Public Class D4015
             ' The register packs the chemistry in bits 8-11 and the cell count in bits 0-3, and
             ' the other bits are ignored. Example: 0x0806 gives Chemistry 0x800 (programmable
             ' lead-acid) and CellCount 6.
-            Chemistry = (CellCount And &HF00S)
-            CellCount = (CellCount And &HF)
+            Chemistry = (CellCount And ChemistryTypeMask)
+            CellCount = (CellCount And CellCountMask)
             ' This is written before the scaling below, so this box shows the per-cell limit.
             CellBSRTextBox.Text = BSRHighMax.ToString("F1")
             ' This scales the limit in place to the whole pack, so BSRHighMax must hold the
@@ -74,46 +74,46 @@ Partial Public Class D4015
             ' The unmatched case leaves the raw masked value, which is never 2, so the
             ' non-lead-acid cell count check is then applied.
             Select Case Chemistry
-                Case &H0S        'Programmable LI-Ion
+                Case LiIonProg        'Programmable LI-Ion
                     Me.PanelEx1.Text = "Li-Ion Programmable"
-                    Chemistry = 0  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = LiIon  'Convert to chemistry encoding used in Arduino code
                     SetupLiIonProgrammable()
-                Case &H100S        'Fixed 4.2 LI-Ion
+                Case LiIon42V        'Fixed 4.2 LI-Ion
                     Me.PanelEx1.Text = "Li-Ion 4.2V Fixed"
-                    Chemistry = 0  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = LiIon  'Convert to chemistry encoding used in Arduino code
                     SetupLiIon42VFixed()
-                Case &H200S        'Fixed 4.1 LI-Ion
+                Case LiIon41V        'Fixed 4.1 LI-Ion
                     Me.PanelEx1.Text = "Li-Ion 4.1V Fixed"
-                    Chemistry = 0  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = LiIon  'Convert to chemistry encoding used in Arduino code
                     SetupLiIon41VFixed()
-                Case &H300S        'Fixed 4.0 LI-Ion
+                Case LiIon40V        'Fixed 4.0 LI-Ion
                     Me.PanelEx1.Text = "Li-Ion 4.0V Fixed"
-                    Chemistry = 0  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = LiIon  'Convert to chemistry encoding used in Arduino code
                     SetupLiIon40VFixed()
-                Case &H400S        'Programmable LiFePO4
+                Case LiFePO4Prog        'Programmable LiFePO4
                     Me.PanelEx1.Text = "LiFePO4 Programmable"
-                    Chemistry = 1  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = LiFePO4  'Convert to chemistry encoding used in Arduino code
                     SetupLiFePO4Programmable()
-                Case &H500S        'Fixed Fast LiFePO4
+                Case LiFePO4Fast        'Fixed Fast LiFePO4
                     Me.PanelEx1.Text = "LiFePO4 Fixed Fast Charge"
-                    Chemistry = 1  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = LiFePO4  'Convert to chemistry encoding used in Arduino code
                     SetupLiFePO4FixedFast()
-                Case &H600S         'Fixed Standard LiFePO4
+                Case LiFePO4Std         'Fixed Standard LiFePO4
                     Me.PanelEx1.Text = "LiFePO4 Fixed Standard Charge"
-                    Chemistry = 1  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = LiFePO4  'Convert to chemistry encoding used in Arduino code
                     SetupLiFePO4FixedStandard()
-                Case &H700S        'Fixed Lead-Acid
+                Case PbAcidFixed        'Fixed Lead-Acid
                     Me.PanelEx1.Text = "Lead-Acid Fixed"
-                    Chemistry = 2  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = PbAcid  'Convert to chemistry encoding used in Arduino code
                     ' Lead-acid has no JEITA. The checkbox is locked and JEITA turned off before
                     ' the setup runs, and the JEITA recovery and plot below are skipped for
                     ' Chemistry 2.
                     ENJeitaCheckBox.Enabled = False
                     DisableJEITA()
                     SetupPbAcidFixed()
-                Case &H800S        'Programmable Lead-Acid
+                Case PbAcidProg        'Programmable Lead-Acid
                     Me.PanelEx1.Text = "Lead-Acid Programmable"
-                    Chemistry = 2  'Convert to chemistry encoding used in Arduino code
+                    Chemistry = PbAcid  'Convert to chemistry encoding used in Arduino code
                     ' This is the same JEITA shutdown as the fixed lead-acid case.
                     ENJeitaCheckBox.Enabled = False
                     DisableJEITA()
@@ -125,10 +125,10 @@ Partial Public Class D4015
                     ConfigurationError = True
             End Select
             ' This relies on the mapping above: 2 means lead-acid only after a matched case.
-            If Chemistry <> 2 Then      'Lead-Acid
+            If Chemistry <> PbAcid Then      'Lead-Acid
                 Select Case CellCount
                     ' Li-ion and LiFePO4 accept 1 to 9 cells, so 0 and 10 to 15 are flagged.
-                    Case 1 To 9
+                    Case OneCell To NineCells
                         Me.PanelEx2.Text = "Cell Count = " & CellCount.ToString
                     Case Else
                         Me.PanelEx2.Text = "Only 1 ~ 9 cells allowed"
@@ -137,7 +137,7 @@ Partial Public Class D4015
             Else
                 Select Case CellCount
                     ' Lead-acid accepts only 3, 6 or 12 cells.
-                    Case 3, 6, 12
+                    Case ThreeCells, SixCells, TwelveCells
                         Me.PanelEx2.Text = "Cell Count = " & CellCount.ToString
                     Case Else
                         Me.PanelEx2.Text = "Only 3,6 or 12 cells allowed"
@@ -155,7 +155,7 @@ Partial Public Class D4015
                 InitRunningPlot()
                 ' JEITA recovery and plotting are skipped for lead-acid, which was given no JEITA
                 ' above.
-                If Chemistry <> 2 Then  'Not Lead-Acid
+                If Chemistry <> PbAcid Then  'Not Lead-Acid
                     RecoverJEITASettingsTab()
                     InitJEITAPlot()
                     PlotJEITASet()

@@ -135,7 +135,7 @@ Partial Public Class D4015
 
                 ' ''''''''''''''''' ' Green pointer is thermal regulation point(Vfloat), Red pointer is  absolute MAX(Cellcount * Vcell_max)' ' ''''''''''''''''
                 Dim TotalPointerOffsetValue As Decimal = CDec(DashboardVBATGauge.CircularScales(0).Pointers("RedPointer").Value)
-                If Chemistry = 1 Then
+                If Chemistry = LiFePO4 Then
                     ' CDec throws if the delta box holds non-numeric text, which ends this pass
                     ' in the Catch. The yellow pointer is the red value plus the
                     ' absorb delta, capped at 4.2 times CellCount. For example, with red at 12.6,
@@ -145,7 +145,7 @@ Partial Public Class D4015
                     DashboardVBATGauge.CircularScales(0).Pointers("YellowPointer").Value = Min(4.2 * CellCount, TotalPointerOffsetValue)
                 End If
 
-                If Chemistry = 2 Then
+                If Chemistry = PbAcid Then
                     TotalPointerOffsetValue = Decimal.Add(TotalPointerOffsetValue, CDec(VabsorbDeltaTextBox.Text))
                     ' Yellow
                     DashboardVBATGauge.CircularScales(0).Pointers("YellowPointer").Value = Min(2.6 * CellCount, TotalPointerOffsetValue)
@@ -178,7 +178,7 @@ Partial Public Class D4015
 
                 ' Checks to see that none of the bits are set, if so then equalize is stopped.
                 ' If Vbat is below Vfloat -0.5V then EZ
-                If (GetURegister(CHARGER_STATE) And 1024) = 0 Then
+                If (GetURegister(CHARGER_STATE) And rs_equalize_charge) = 0 Then
                     ' 1024 tests bit 10 of CHARGER_STATE. While that bit is clear, this runs on
                     ' every poll, not only once.
                     SendViaBulkTransfer("eZ")
@@ -445,7 +445,7 @@ Partial Public Class D4015
             CurrentAmbientTemptextbox.SelectionLength = 0
 
             ' Unlike the poll path, the JEITA plot is not redrawn here for Chemistry 2.
-            If Chemistry <> 2 Then PlotJEITASet()
+            If Chemistry <> PbAcid Then PlotJEITASet()
 
         Catch ex As Exception
             If logging Then

@@ -39,8 +39,8 @@ Partial Public Class D4015
                 New TickInfo(4 * 3600, 0.5, "Time (h)", 1D / 3600D),
                 New TickInfo(12 * 3600, 1, "Time (h)", 1D / 3600D),
                 New TickInfo(24 * 3600, 2, "Time (h)", 1D / 3600D),
-                New TickInfo(7 * 86400, 1, "Time (days)", 1D / secondsperday),
-                New TickInfo(31 * 86400, 5, "Time (days)", 1D / secondsperday)}
+                New TickInfo(7 * secondsperday, 1, "Time (days)", 1D / secondsperday),
+                New TickInfo(31 * secondsperday, 5, "Time (days)", 1D / secondsperday)}
             currentTickInfoIndex = 0
             MyTime = New Stopwatch
             PlotInterval = 1000
@@ -341,7 +341,7 @@ Partial Public Class D4015
                 RecoverSystemSettingsTab()
                 RecoverLimitsandAlertsTab()
                 RecoverCoulombLimits()
-                If Chemistry <> 2 Then
+                If Chemistry <> PbAcid Then
                     RecoverJEITASettingsTab()
                     PlotJEITASet()
                 End If

@@ -43,7 +43,7 @@ Partial Public Class D4015
           ' The UVCL code is the low byte plus one, so the fraction of full scale runs from 1/256
           ' (code 0) to 256/256 (code 255). For example, code 127 gives 0.5 × OnePointTwoVFullsns
           ' × IsnsAmplifier × UVCLDivider.
-          CurrentDashboard.DashboardVINGaugeCircularScales0Pointers2Value = CDec(Round(CDbl((GetSRegister(VIN_UVCL_SETTING) And &HFF) + 1) / 256 * CDbl(OnePointTwoVFullsns * IsnsAmplifier) * CDbl(UVCLDivider), 2))
+          CurrentDashboard.DashboardVINGaugeCircularScales0Pointers2Value = CDec(Round(CDbl((GetSRegister(VIN_UVCL_SETTING) And VinUVCLVoltageMask) + 1) / 256 * CDbl(OnePointTwoVFullsns * IsnsAmplifier) * CDbl(UVCLDivider), 2))
         End If
 
 
@@ -101,16 +101,16 @@ Partial Public Class D4015
           Dim VfloatDisplay As Decimal = 0.0D
           If EnableDummyCheckBox.Checked Then
             VfloatDisplay = CDec(DummyVfloatTextBox.Text)
-          ElseIf Chemistry = 0 Then
+          ElseIf Chemistry = LiIon Then
             ' The float target is a per-cell DAC step above a chemistry-specific offset, times
             ' CellCount. Lithium chemistries use a 5-bit code and lead-acid a 6-bit code. Any
             ' Chemistry value other than 0, 1 or 2 leaves VfloatDisplay at 0, which selects the 5
             ' V range.
-            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And &H1F)) * (LithiumVDACStep) + VOffsetLiIon) * CDec(CellCount)
-          ElseIf Chemistry = 1 Then
-            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And &H1F)) * (LithiumVDACStep) + VOffsetLiFePO4) * CDec(CellCount)
-          ElseIf Chemistry = 2 Then
-            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And &H3F)) * (PbAcidVDACStep) + VOffsetPbAcid) * CDec(CellCount)
+            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And VFloatLiMask)) * (LithiumVDACStep) + VOffsetLiIon) * CDec(CellCount)
+          ElseIf Chemistry = LiFePO4 Then
+            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And VFloatLiMask)) * (LithiumVDACStep) + VOffsetLiFePO4) * CDec(CellCount)
+          ElseIf Chemistry = PbAcid Then
+            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And VFloatPbMask)) * (PbAcidVDACStep) + VOffsetPbAcid) * CDec(CellCount)
           End If
 
           If EnableDummyCheckBox.Checked Then
@@ -128,10 +128,10 @@ Partial Public Class D4015
           ' The deltas raise VfloatDisplay only to size the VBAT gauge, so the range covers the
           ' highest charge target. They are added in dummy mode too, on top of the typed float
           ' value.
-          If (Chemistry = 1) Or (Chemistry = 2) Then
+          If (Chemistry = LiFePO4) Or (Chemistry = PbAcid) Then
             VfloatDisplay += CDec(VabsorbDeltaTextBox.Text)
           End If
-          If (Chemistry = 2) Then
+          If (Chemistry = PbAcid) Then
             VfloatDisplay += CDec(VequalizeDeltaDecimalTextBox.Text)
           End If
 
@@ -371,9 +371,9 @@ Partial Public Class D4015
                       ' The state is masked to its low 11 bits. Only single-bit values 1 through
                       ' 1024 are named below. Zero, or more than one bit set, shows "Charger State
                       ' Fault".
-                      ChargerState = CUShort(DummyStateTextBox.Text) And &H7FF
+                      ChargerState = CUShort(DummyStateTextBox.Text) And ChargerStateMask
                     Else
-                      ChargerState = GetURegister(CHARGER_STATE) And &H7FF
+                      ChargerState = GetURegister(CHARGER_STATE) And ChargerStateMask
                     End If
 
 
@@ -385,16 +385,16 @@ Partial Public Class D4015
 
                       ' In the fault states, system load is taken as the input current alone. The
                       ' target pointer sits at the minimum step, 1/32 of full scale.
-                      Case 1, 2, 4
+                      Case rs_shorted_battery, rs_no_bat_fault, rs_max_charge_time_fault
                         CurrentDashboard.DigitalSYSCurrentValue = Abs(CurrentDashboard.DigitalInputCurrentValue)
                         CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Round(1 / 32 * CDbl(OnePointTwoVFullsns / Rich), 2)
-                      Case 8, 16, 32, 256
+                      Case rs_c_over_x_term, rs_timer_term, rs_thermistor_pause, rs_charger_suspended
                         ' In the terminated, paused and suspended states, the magnitudes of input
                         ' and battery current are summed.
                         CurrentDashboard.DigitalSYSCurrentValue = Abs(CurrentDashboard.DigitalInputCurrentValue) + Abs(CurrentDashboard.DigitalChargeCurrentValue)
 
                         CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Round(1 / 32 * CDbl(OnePointTwoVFullsns / Rich), 2)
-                      Case 64, 128, 512
+                      Case rs_cccv_charge, rs_precondition_charge, rs_absorb_charge
                         ' While charging, the input current that feeds the battery is estimated as
                         ' Vbat × Ibat / (Vsys × efficiency) and subtracted. For example, Iin 2 A,
                         ' Vbat 8 V, Ibat 1 A, Vsys 10 V and efficiency 0.9 give 2 − 0.889 = 1.11
@@ -428,27 +428,27 @@ Partial Public Class D4015
                     End If
 
                     Select Case ChargerState
-                      Case 1
+                      Case rs_shorted_battery
                         CurrentDashboard.ChargerStatePanelExText = "Battery Short Fault"
-                      Case 2
+                      Case rs_no_bat_fault
                         CurrentDashboard.ChargerStatePanelExText = "Battery Missing Fault"
-                      Case 4
+                      Case rs_max_charge_time_fault
                         CurrentDashboard.ChargerStatePanelExText = "Maximum Charge Time Fault"
-                      Case 8
+                      Case rs_c_over_x_term
                         CurrentDashboard.ChargerStatePanelExText = "C/x termination"
-                      Case 16
+                      Case rs_timer_term
                         CurrentDashboard.ChargerStatePanelExText = "Timer Termination"
-                      Case 32
+                      Case rs_thermistor_pause
                         CurrentDashboard.ChargerStatePanelExText = "NTC Pause"
-                      Case 64
+                      Case rs_cccv_charge
                         CurrentDashboard.ChargerStatePanelExText = "CC-CV charging"
-                      Case 128
+                      Case rs_precondition_charge
                         CurrentDashboard.ChargerStatePanelExText = "Precharge"
-                      Case 256
+                      Case rs_charger_suspended
                         CurrentDashboard.ChargerStatePanelExText = "Charger Suspended"
-                      Case 512
+                      Case rs_absorb_charge
                         CurrentDashboard.ChargerStatePanelExText = "Absorb Charge"
-                      Case 1024
+                      Case rs_equalize_charge
                         CurrentDashboard.ChargerStatePanelExText = "Equalize Charge"
                       Case Else
                         CurrentDashboard.ChargerStatePanelExText = "Charger State Fault"
@@ -458,18 +458,18 @@ Partial Public Class D4015
                     If EnableDummyCheckBox.Checked Then
                       ' Only the low 4 bits are kept, and only a single set bit is named. Zero, or
                       ' a combination of bits, reads as "Charger not charging".
-                      ChargerStatus = CUShort(DummyStatusTextBox.Text) And &HF
+                      ChargerStatus = CUShort(DummyStatusTextBox.Text) And ChargerStatusMask
                     Else
-                      ChargerStatus = GetURegister(CHARGE_STATUS) And &HF
+                      ChargerStatus = GetURegister(CHARGE_STATUS) And ChargerStatusMask
                     End If
                     Select Case ChargerStatus
-                      Case 1
+                      Case cs_constant_voltage
                         CurrentDashboard.ChargerStatusPanelExText = "Constant Voltage (CV)"
-                      Case 2
+                      Case cs_constant_current
                         CurrentDashboard.ChargerStatusPanelExText = "Constant Current (CC)"
-                      Case 4
+                      Case cs_at_iin_ilim
                         CurrentDashboard.ChargerStatusPanelExText = "IIN Limit Active"
-                      Case 8
+                      Case cs_at_vin_uvcl
                         CurrentDashboard.ChargerStatusPanelExText = "Vin UVCL Active"
                       Case Else
                         CurrentDashboard.ChargerStatusPanelExText = "Charger not charging"
