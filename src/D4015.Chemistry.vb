@@ -189,13 +189,13 @@ Partial Public Class D4015
                     If (EPotCorrection = 0) Then CalibrateEPot()
 
                     'From DC2039's NTC setting, thermistor's value could infer the current ambient temp.
-                    Dim NtcI As Decimal = GetSRegister(NTC_RATIO) / OnePointTwoVFullScale
+                    Dim NtcRatio As Decimal = GetSRegister(NTC_RATIO) / OnePointTwoVFullScale
                     ' The ratio register divided by OnePointTwoVFullScale gives r =
                     ' NTC_THERM/(NTC_THERM+Rbias), and r/(1-r) turns it into NTC_THERM/Rbias.
                     ' Example: r = 0.5 gives 1.0, the thermistor equal to the bias resistor, and r
                     ' = 0.25 gives 0.333. r = 1 (an open thermistor) gives no temperature.
-                    If NtcI < 1 Then
-                        Dim NtcR As Decimal = NtcI / (1 - NtcI)   'The input jumper's value should be NTC_RATIO = NTC_THERM/(NTC_THERM+Rbias) 
+                    If NtcRatio < 1 Then
+                        Dim NtcR As Decimal = NtcRatio / (1 - NtcRatio)   'The input jumper's value should be NTC_RATIO = NTC_THERM/(NTC_THERM+Rbias) 
                         ' This inverts the curve fit NtcR^(-c) = a + b*T, so T = (NtcR^(-c) - a)/b,
                         ' rounded to one decimal. With NtcR = 1 the power is 1 whatever c is, so T =
                         ' (1 - a)/b. The ^ operator works in Double, so the Decimals are converted

@@ -394,7 +394,7 @@ Partial Public Class D4015
         Catch ex As Exception
             If logging Then
                 Dim message As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_keypress': " + message, LoggingService.LogPriority.Error)
+                MyLog.WriteLog("From 'CurrentAmbientTemptextbox_KeyPress': " + message, LoggingService.LogPriority.Error)
             End If
 
         End Try
@@ -419,7 +419,7 @@ Partial Public Class D4015
 
     Private Sub Update_CurrentAmbientTemptextbox()
         Try
-            Dim RawData As Decimal = 0.0
+            Dim NtcRatio As Decimal = 0.0
             ' The input is clamped to AmbientTempMin..AmbientTempMax before it is sent. CDec
             ' throws on text that is not a number, so callers revert such text to LastAmbientTemp
             ' first.
@@ -428,16 +428,16 @@ Partial Public Class D4015
             ' was typed.
             setEpotPermanent(CurrentAmbientTempclampedAndRounded)
 
-            ' A reading equal to OnePointTwoVFullScale makes 1 - RawData zero, so the Decimal
+            ' A reading equal to OnePointTwoVFullScale makes 1 - NtcRatio zero, so the Decimal
             ' division below throws. The catch logs it, and LastAmbientTemp, the gauge and the box
             ' keep their old values, although setEpotPermanent has already sent the clamped value.
-            RawData = GetSRegister(NTC_RATIO) / OnePointTwoVFullScale
+            NtcRatio = GetSRegister(NTC_RATIO) / OnePointTwoVFullScale
 
             ' The temperature comes from the read-back ratio, not from the typed value. For
-            ' example, a ratio of 0.5 gives RawData / (1 - RawData) = 1, and 1 raised to any power
+            ' example, a ratio of 0.5 gives NtcRatio / (1 - NtcRatio) = 1, and 1 raised to any power
             ' is 1, so the result is (1 - A) / B. CInt rounds to the nearest integer, and halves
             ' go to the even one.
-            LastAmbientTemp = CInt((((RawData / (1 - RawData)) ^ (-c)) - A) / B)
+            LastAmbientTemp = CInt((((NtcRatio / (1 - NtcRatio)) ^ (-c)) - a) / b)
             ' User specified value
             DashboardNTCGauge.LinearScales(0).Pointers(0).Value = LastAmbientTemp
             ' Write to textbox value for clarity

@@ -486,12 +486,12 @@ Partial Public Class D4015
                     ' The NTC ratio is always read from the register, even in dummy mode. If it
                     ' reaches OnePointTwoVFullScale (an open thermistor), there is no temperature
                     ' and the gauge value stays 0.
-                    Dim NTCVdac As Decimal = (CDec(GetSRegister(NTC_RATIO))) / OnePointTwoVFullScale
+                    Dim NtcRatio As Decimal = (CDec(GetSRegister(NTC_RATIO))) / OnePointTwoVFullScale
 
                     ' The divider ratio r/(1−r) is raised to −c, then offset by a and scaled by b.
                     ' CInt rounds to the nearest whole number, with halves going to the even
                     ' value.
-                    If NTCVdac < 1 Then CurrentDashboard.DashboardNTCGaugeLinearScales0Pointers0Value = CInt((((NTCVdac / (1 - NTCVdac)) ^ (-c)) - a) / b)
+                    If NtcRatio < 1 Then CurrentDashboard.DashboardNTCGaugeLinearScales0Pointers0Value = CInt((((NtcRatio / (1 - NtcRatio)) ^ (-c)) - a) / b)
 
                     If EnableDummyCheckBox.Checked Then
                       CurrentDashboard.DashboarddieGaugeLinearScales0Pointers0Value = CInt(DummyDieTempTextBox.Text)

@@ -17,8 +17,8 @@ Partial Public Class D4015
     Private Function MakeNewExcelFile() As Boolean
         Try
             ' Keeps the path up to the last backslash or slash, which is the folder holding the executable.
-            Dim Executable As String = System.Reflection.Assembly.GetExecutingAssembly().Location.Remove(System.Reflection.Assembly.GetExecutingAssembly().Location.LastIndexOfAny("\/"))
-            If System.IO.File.Exists(Executable & "\" & "template.xls") Then
+            Dim ExecutableFolder As String = System.Reflection.Assembly.GetExecutingAssembly().Location.Remove(System.Reflection.Assembly.GetExecutingAssembly().Location.LastIndexOfAny("\/"))
+            If System.IO.File.Exists(ExecutableFolder & "\" & "template.xls") Then
 
                 If Not My.Computer.FileSystem.DirectoryExists(ExcelFilepath) Then
                     IO.Directory.CreateDirectory(ExcelFilepath)
@@ -27,7 +27,7 @@ Partial Public Class D4015
                 ' ExcelFilepath is joined without a separator, so it must end in one. CopyFile
                 ' does not overwrite here, so an existing workbook throws and the function returns
                 ' False.
-                My.Computer.FileSystem.CopyFile(Executable & "\" & "template.xls", ExcelFilepath & Device & ", " & SerialNumber & ".xls")
+                My.Computer.FileSystem.CopyFile(ExecutableFolder & "\" & "template.xls", ExcelFilepath & Device & ", " & SerialNumber & ".xls")
 
                 Dim SaveExcelFile As New SmartXLS.WorkBook
                 SaveExcelFile.read(ExcelFilepath & Device & ", " & SerialNumber & ".xls")
@@ -118,8 +118,8 @@ Partial Public Class D4015
             End If
             Return False
         Catch ex As Exception
-            Dim MyException As Integer = Runtime.InteropServices.Marshal.GetHRForException(ex)
-            MessageBox.Show("File exists but couldn't write to it.  Error code " & MyException.ToString, "Warning", MessageBoxButtons.OK)
+            Dim HResult As Integer = Runtime.InteropServices.Marshal.GetHRForException(ex)
+            MessageBox.Show("File exists but couldn't write to it.  Error code " & HResult.ToString, "Warning", MessageBoxButtons.OK)
             If logging Then
                 Dim ExceptionMessage As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
                 MyLog.WriteLog("From 'SaveToExcelFile': " & ExceptionMessage, LoggingService.LogPriority.Error)

@@ -10,15 +10,15 @@ Public Class QWizard
     ''' Finds the board window whose Name is "LTC4015," plus whatever follows the first comma in
     ''' this form's Name. With no comma, the whole Name is used.
     ''' </summary>
-    Private Sub QWizardHolder_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub QWizard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim A4015WinCount As Integer = 0
-            For A4015WinCount = 0 To Me.MdiParent.MdiChildren.Length - 1
-                If Me.MdiParent.MdiChildren(A4015WinCount).Name.Equals("LTC4015," & Me.Name.Substring(Me.Name.IndexOf(",") + 1, Me.Name.Length - (Me.Name.IndexOf(",") + 1))) Then
+            Dim WindowIndex As Integer = 0
+            For WindowIndex = 0 To Me.MdiParent.MdiChildren.Length - 1
+                If Me.MdiParent.MdiChildren(WindowIndex).Name.Equals("LTC4015," & Me.Name.Substring(Me.Name.IndexOf(",") + 1, Me.Name.Length - (Me.Name.IndexOf(",") + 1))) Then
                     Exit For
                 End If
             Next
-            Bossform = DirectCast(Me.MdiParent.MdiChildren(A4015WinCount), D4015)
+            Bossform = DirectCast(Me.MdiParent.MdiChildren(WindowIndex), D4015)
             ' Restores the entries last committed in this board window, so reopening the wizard
             ' shows them.
             BatterymAHrTextBox.Text = Bossform.OldBatterymAHrtextbox
@@ -32,7 +32,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'QWizardHolder_Load': " & Msg, LoggingService.LogPriority.Error)
+                Bossform.MyLog.WriteLog("From 'QWizard_Load': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -109,13 +109,13 @@ Public Class QWizard
     ''' <summary>
     ''' Puts the caret in the capacity box; its GotFocus handler then selects all of it.
     ''' </summary>
-    Private Sub WizardPage2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WizardPage2.AfterPageDisplayed
+    Private Sub WizardPage2_AfterPageDisplayed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WizardPage2.AfterPageDisplayed
         Try
             BatterymAHrTextBox.Focus()
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'WizardPage2_Enter': " & Msg, LoggingService.LogPriority.Error)
+                Bossform.MyLog.WriteLog("From 'WizardPage2_AfterPageDisplayed': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -130,7 +130,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_MouseClick': " & Msg, LoggingService.LogPriority.Error)
+                Bossform.MyLog.WriteLog("From 'BatterymAHrTextBox_Click': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -229,10 +229,10 @@ Public Class QWizard
 
     Private Sub BatterymAHrTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BatterymAHrTextBox.KeyPress
         Try
-            Dim MyString As String = Chr(8) & "0123456789"
+            Dim allowed As String = Chr(8) & "0123456789"
             ' Chr(8) is Backspace. Only it and digits get through, so no sign, separator or
             ' decimal point can be typed.
-            If (MyString.IndexOf(e.KeyChar) = -1) Then
+            If (allowed.IndexOf(e.KeyChar) = -1) Then
                 e.Handled = True
             End If
         Catch ex As Exception
@@ -287,7 +287,7 @@ Public Class QWizard
         Catch ex As Exception
             If Bossform.logging Then
                 Dim Msg As String = String.Format("{0}; Inner Ex: {1}; Stack Trace: {2}", ex.Message, ex.InnerException, ex.StackTrace)
-                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox)_MouseClick': " & Msg, LoggingService.LogPriority.Error)
+                Bossform.MyLog.WriteLog("From 'BatterySoCTextBox_Click': " & Msg, LoggingService.LogPriority.Error)
             End If
         End Try
     End Sub
@@ -382,13 +382,13 @@ Public Class QWizard
     Private Sub BatterySoCTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BatterySoCTextBox.KeyPress
         Try
 
-            Dim MyString As String = Chr(8) & "0123456789."
+            Dim allowed As String = Chr(8) & "0123456789."
             ' after a decimal don't allow another decimal
             If (BatterySoCTextBox.Text.IndexOf(".") <> -1) Then
-                MyString = Chr(8) & "0123456789"
+                allowed = Chr(8) & "0123456789"
             End If
 
-            If (MyString.IndexOf(e.KeyChar) = -1) Then
+            If (allowed.IndexOf(e.KeyChar) = -1) Then
                 e.Handled = True
             End If
         Catch ex As Exception
