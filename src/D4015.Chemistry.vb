@@ -210,8 +210,7 @@ Partial Public Class D4015
             ElseIf Me.ConfigurationError Then
                 ' This is reached only when ConfigurationError is set. A BoardError with a valid
                 ' configuration falls through with no message.
-                Dim response As DialogResult
-                response = MessageBox.Show("Number of cells, or chemistry misconfigured.  GUI will display troubleshooting information only!", "Error" _
+                MessageBox.Show("Number of cells, or chemistry misconfigured.  GUI will display troubleshooting information only!", "Error" _
                                            , MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                 'need to complete update of gui even though there are errors

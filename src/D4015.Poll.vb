@@ -33,7 +33,7 @@ Partial Public Class D4015
         Else
           ' The ADC count is converted to volts at the pin by AtoDBitsPerVolt, then scaled up by
           ' the board's input divider. Max clamps a negative reading to 0 V.
-          CurrentDashboard.DigitalVINVoltageValue = Max(0.0D, ((CDec(GetSRegister(VIN))) / AtoDBitsPerVolt) * VinDivider)
+          CurrentDashboard.DigitalVINVoltageValue = Max(0.0D, GetSRegister(VIN) / AtoDBitsPerVolt * VinDivider)
         End If
         CurrentDashboard.DashboardVINGaugeCircularScales0Pointers0Value = Round(CurrentDashboard.DigitalVINVoltageValue, 2)
 
@@ -43,7 +43,7 @@ Partial Public Class D4015
           ' The UVCL code is the low byte plus one, so the fraction of full scale runs from 1/256
           ' (code 0) to 256/256 (code 255). For example, code 127 gives 0.5 × OnePointTwoVFullsns
           ' × IsnsAmplifier × UVCLDivider.
-          CurrentDashboard.DashboardVINGaugeCircularScales0Pointers2Value = CDec(Round(CDbl((GetSRegister(VIN_UVCL_SETTING) And VinUVCLVoltageMask) + 1) / 256 * CDbl(OnePointTwoVFullsns * IsnsAmplifier) * CDbl(UVCLDivider), 2))
+          CurrentDashboard.DashboardVINGaugeCircularScales0Pointers2Value = Round(((GetSRegister(VIN_UVCL_SETTING) And VinUVCLVoltageMask) + 1) / 256 * (OnePointTwoVFullsns * IsnsAmplifier) * UVCLDivider, 2)
         End If
 
 
@@ -106,11 +106,11 @@ Partial Public Class D4015
             ' CellCount. Lithium chemistries use a 5-bit code and lead-acid a 6-bit code. Any
             ' Chemistry value other than 0, 1 or 2 leaves VfloatDisplay at 0, which selects the 5
             ' V range.
-            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And VFloatLiMask)) * (LithiumVDACStep) + VOffsetLiIon) * CDec(CellCount)
+            VfloatDisplay = ((GetSRegister(VCHARGE_SETTING) And VFloatLiMask) * LithiumVDACStep + VOffsetLiIon) * CellCount
           ElseIf Chemistry = LiFePO4 Then
-            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And VFloatLiMask)) * (LithiumVDACStep) + VOffsetLiFePO4) * CDec(CellCount)
+            VfloatDisplay = ((GetSRegister(VCHARGE_SETTING) And VFloatLiMask) * LithiumVDACStep + VOffsetLiFePO4) * CellCount
           ElseIf Chemistry = PbAcid Then
-            VfloatDisplay = ((CDec(GetSRegister(VCHARGE_SETTING) And VFloatPbMask)) * (PbAcidVDACStep) + VOffsetPbAcid) * CDec(CellCount)
+            VfloatDisplay = ((GetSRegister(VCHARGE_SETTING) And VFloatPbMask) * PbAcidVDACStep + VOffsetPbAcid) * CellCount
           End If
 
           If EnableDummyCheckBox.Checked Then
@@ -118,7 +118,7 @@ Partial Public Class D4015
           Else
             ' The converted reading is multiplied by CellCount, so the gauge shows the pack
             ' voltage.
-            CurrentDashboard.DigitalVBATVoltageValue = Max(0.0D, ((((CDec(GetSRegister(VBAT))) / AtoDBitsPerVolt) * VbatDivider) * (CDec(CellCount))))
+            CurrentDashboard.DigitalVBATVoltageValue = Max(0.0D, GetSRegister(VBAT) / AtoDBitsPerVolt * VbatDivider * CellCount)
           End If
           CurrentDashboard.DashboardVBATGaugeCircularScales0GreenPointerValue = Max(0.0, Round(CurrentDashboard.DigitalVBATVoltageValue, 2))
           ' The red pointer must be set before the absorb and equalize deltas are added below, so
@@ -154,19 +154,19 @@ Partial Public Class D4015
             End If
             ' The VBAT range follows the charge target, not the measured voltage, so the dial does
             ' not rescale as the battery charges.
-            If Convert.ToDouble(VfloatDisplay) < 4.5 Then
+            If VfloatDisplay < 4.5 Then
               CurrentDashboard.DashboardVBATGaugeCircularScales0MaxValue = 5
               CurrentDashboard.DashboardVBATGaugeCircularScales0MajorTickMarksInterval = 1
               CurrentDashboard.DashboardVBATGaugeCircularScales0MinorTickMarksInterval = 0.1
-            ElseIf Convert.ToDouble(VfloatDisplay) < 9.5 Then
+            ElseIf VfloatDisplay < 9.5 Then
               CurrentDashboard.DashboardVBATGaugeCircularScales0MaxValue = 10
               CurrentDashboard.DashboardVBATGaugeCircularScales0MajorTickMarksInterval = 1
               CurrentDashboard.DashboardVBATGaugeCircularScales0MinorTickMarksInterval = 0.1
-            ElseIf Convert.ToDouble(VfloatDisplay) < 19.5 Then
+            ElseIf VfloatDisplay < 19.5 Then
               CurrentDashboard.DashboardVBATGaugeCircularScales0MaxValue = 20
               CurrentDashboard.DashboardVBATGaugeCircularScales0MajorTickMarksInterval = 2
               CurrentDashboard.DashboardVBATGaugeCircularScales0MinorTickMarksInterval = 0.2
-            ElseIf Convert.ToDouble(VfloatDisplay) < 29.5 Then
+            ElseIf VfloatDisplay < 29.5 Then
               CurrentDashboard.DashboardVBATGaugeCircularScales0MaxValue = 30
               CurrentDashboard.DashboardVBATGaugeCircularScales0MajorTickMarksInterval = 3
               CurrentDashboard.DashboardVBATGaugeCircularScales0MinorTickMarksInterval = 0.3
@@ -184,7 +184,7 @@ Partial Public Class D4015
               Else
                 ' Battery current is not clamped. A negative value is kept, and the readout and
                 ' symmetric gauge below are sized to show it.
-                CurrentDashboard.DigitalChargeCurrentValue = CDec(GetSRegister(IBAT)) / (AtoDBitsPerVolt * IsnsAmplifier * Rich)
+                CurrentDashboard.DigitalChargeCurrentValue = GetSRegister(IBAT) / (AtoDBitsPerVolt * IsnsAmplifier * Rich)
               End If
 
               CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers0Value = Round(CurrentDashboard.DigitalChargeCurrentValue, 2)
@@ -228,22 +228,22 @@ Partial Public Class D4015
               ' The IBAT gauge range comes from the full-scale current OnePointTwoVFullsns / Rich,
               ' not from the reading. It stays fixed for a given sense resistor. For example, a
               ' ratio of 3.0 selects ±5 A.
-              If Convert.ToDouble(OnePointTwoVFullsns / Rich) < 2.0 Then
+              If OnePointTwoVFullsns / Rich < 2.0 Then
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MinValue = -2.5
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MaxValue = 2.5
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MajorTickMarksInterval = 0.5
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MinorTickMarksInterval = 0.05
-              ElseIf Convert.ToDouble(OnePointTwoVFullsns / Rich) < 4.5 Then
+              ElseIf OnePointTwoVFullsns / Rich < 4.5 Then
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MinValue = -5
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MaxValue = 5
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MajorTickMarksInterval = 1
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MinorTickMarksInterval = 0.1
-              ElseIf Convert.ToDouble(OnePointTwoVFullsns / Rich) < 9.5 Then
+              ElseIf OnePointTwoVFullsns / Rich < 9.5 Then
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MinValue = -10
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MaxValue = 10
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MajorTickMarksInterval = 2
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MinorTickMarksInterval = 0.2
-              ElseIf Convert.ToDouble(OnePointTwoVFullsns / Rich) < 24.5 Then
+              ElseIf OnePointTwoVFullsns / Rich < 24.5 Then
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MinValue = -25
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MaxValue = 25
                 CurrentDashboard.DashboardIBATGaugeCircularScales0MajorTickMarksInterval = 5
@@ -264,7 +264,7 @@ Partial Public Class D4015
                   CurrentDashboard.DigitalInputCurrentValue = CDec(DummyIinTextBox.Text)
                 Else
                   ' Input current is clamped at 0, unlike battery current.
-                  CurrentDashboard.DigitalInputCurrentValue = Max(0.0D, ((CDec(GetSRegister(IIN))) / (AtoDBitsPerVolt * IsnsAmplifier * Riin)))
+                  CurrentDashboard.DigitalInputCurrentValue = Max(0.0D, GetSRegister(IIN) / (AtoDBitsPerVolt * IsnsAmplifier * Riin))
                 End If
                 CurrentDashboard.DashboardIINGaugeCircularScales0Pointers0Value = Round(CurrentDashboard.DigitalInputCurrentValue, 2)
 
@@ -274,7 +274,7 @@ Partial Public Class D4015
                   ' The input-limit code is the low 6 bits plus one, in steps of 0.0005 V across
                   ' Riin. For example, code 63 gives 64 × 0.0005 = 0.032 V, which is 3.2 A when
                   ' Riin is 0.01.
-                  CurrentDashboard.DashboardIINGaugeCircularScales0Pointers1Value = Max(0.0, Round(((GetSRegister(IIN_LIMIT_DAC) And &H3F) + 1) * 0.0005 / CDbl(Riin), 2))
+                  CurrentDashboard.DashboardIINGaugeCircularScales0Pointers1Value = Max(0.0, Round(((GetSRegister(IIN_LIMIT_DAC) And &H3F) + 1) * 0.0005 / Riin, 2))
                 End If
 
                 CurrentDashboard.DigitalInputCurrentMinValue = 0
@@ -292,20 +292,20 @@ Partial Public Class D4015
                 End If
                 ' As with IBAT, the IIN range is fixed by the full-scale current for Riin and has
                 ' no negative side.
-                If Convert.ToDouble(OnePointTwoVFullsns / Riin) < 2.0 Then
+                If OnePointTwoVFullsns / Riin < 2.0 Then
 
                   CurrentDashboard.DashboardIINGaugeCircularScales0MaxValue = 2.5
                   CurrentDashboard.DashboardIINGaugeCircularScales0MajorTickMarksInterval = 0.25
                   CurrentDashboard.DashboardIINGaugeCircularScales0MinorTickMarksInterval = 0.025
-                ElseIf Convert.ToDouble(OnePointTwoVFullsns / Riin) < 4.5 Then
+                ElseIf OnePointTwoVFullsns / Riin < 4.5 Then
                   CurrentDashboard.DashboardIINGaugeCircularScales0MaxValue = 5
                   CurrentDashboard.DashboardIINGaugeCircularScales0MajorTickMarksInterval = 0.5
                   CurrentDashboard.DashboardIINGaugeCircularScales0MinorTickMarksInterval = 0.05
-                ElseIf Convert.ToDouble(OnePointTwoVFullsns / Riin) < 9.5 Then
+                ElseIf OnePointTwoVFullsns / Riin < 9.5 Then
                   CurrentDashboard.DashboardIINGaugeCircularScales0MaxValue = 10
                   CurrentDashboard.DashboardIINGaugeCircularScales0MajorTickMarksInterval = 1
                   CurrentDashboard.DashboardIINGaugeCircularScales0MinorTickMarksInterval = 0.1
-                ElseIf Convert.ToDouble(OnePointTwoVFullsns / Riin) < 24.5 Then
+                ElseIf OnePointTwoVFullsns / Riin < 24.5 Then
                   CurrentDashboard.DashboardIINGaugeCircularScales0MaxValue = 25
                   CurrentDashboard.DashboardIINGaugeCircularScales0MajorTickMarksInterval = 5
                   CurrentDashboard.DashboardIINGaugeCircularScales0MinorTickMarksInterval = 0.5
@@ -323,7 +323,7 @@ Partial Public Class D4015
                   If EnableDummyCheckBox.Checked Then
                     CurrentDashboard.DigitalVsysVoltageValue = CDec(DummyVsysTextBox.Text)
                   Else
-                    CurrentDashboard.DigitalVsysVoltageValue = Max(0.0D, ((CDec(GetSRegister(VSYS))) / AtoDBitsPerVolt) * VsysDivider)
+                    CurrentDashboard.DigitalVsysVoltageValue = Max(0.0D, GetSRegister(VSYS) / AtoDBitsPerVolt * VsysDivider)
                   End If
                   CurrentDashboard.DashboardVSYSGaugeCircularScales0Pointers0Value = Round(CurrentDashboard.DigitalVsysVoltageValue, 2)
                   CurrentDashboard.DigitalVsysVoltageMinValue = 0
@@ -387,13 +387,13 @@ Partial Public Class D4015
                       ' target pointer sits at the minimum step, 1/32 of full scale.
                       Case rs_shorted_battery, rs_no_bat_fault, rs_max_charge_time_fault
                         CurrentDashboard.DigitalSYSCurrentValue = Abs(CurrentDashboard.DigitalInputCurrentValue)
-                        CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Round(1 / 32 * CDbl(OnePointTwoVFullsns / Rich), 2)
+                        CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Round(1 / 32 * (OnePointTwoVFullsns / Rich), 2)
                       Case rs_c_over_x_term, rs_timer_term, rs_thermistor_pause, rs_charger_suspended
                         ' In the terminated, paused and suspended states, the magnitudes of input
                         ' and battery current are summed.
                         CurrentDashboard.DigitalSYSCurrentValue = Abs(CurrentDashboard.DigitalInputCurrentValue) + Abs(CurrentDashboard.DigitalChargeCurrentValue)
 
-                        CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Round(1 / 32 * CDbl(OnePointTwoVFullsns / Rich), 2)
+                        CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Round(1 / 32 * (OnePointTwoVFullsns / Rich), 2)
                       Case rs_cccv_charge, rs_precondition_charge, rs_absorb_charge
                         ' While charging, the input current that feeds the battery is estimated as
                         ' Vbat × Ibat / (Vsys × efficiency) and subtracted. For example, Iin 2 A,
@@ -408,7 +408,7 @@ Partial Public Class D4015
                         Else
                           ' The charge-current code is the low 5 bits plus one, over 32. Code 31
                           ' gives full scale and code 0 gives 1/32 of it.
-                          CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Max(0.0, Round(((GetSRegister(ICHARGE_DAC) And &H1F) + 1) / 32 * CDbl(OnePointTwoVFullsns / Rich), 2))
+                          CurrentDashboard.DashboardIBATGaugeCircularScales0Pointers1Value = Max(0.0, Round(((GetSRegister(ICHARGE_DAC) And &H1F) + 1) / 32 * (OnePointTwoVFullsns / Rich), 2))
                         End If
 
 
@@ -486,7 +486,7 @@ Partial Public Class D4015
                     ' The NTC ratio is always read from the register, even in dummy mode. If it
                     ' reaches OnePointTwoVFullScale (an open thermistor), there is no temperature
                     ' and the gauge value stays 0.
-                    Dim NtcRatio As Decimal = (CDec(GetSRegister(NTC_RATIO))) / OnePointTwoVFullScale
+                    Dim NtcRatio As Decimal = GetSRegister(NTC_RATIO) / OnePointTwoVFullScale
 
                     ' The divider ratio r/(1−r) is raised to −c, then offset by a and scaled by b.
                     ' CInt rounds to the nearest whole number, with halves going to the even
@@ -498,7 +498,7 @@ Partial Public Class D4015
                     Else
                       ' Die temperature is linear in the pin voltage: (V − DieTempIntercept) /
                       ' DieTempSlope, rounded by CInt.
-                      CurrentDashboard.DashboarddieGaugeLinearScales0Pointers0Value = CInt(((CDec(GetSRegister(DIE_TEMP))) / AtoDBitsPerVolt - DieTempIntercept) / DieTempSlope)
+                      CurrentDashboard.DashboarddieGaugeLinearScales0Pointers0Value = CInt((GetSRegister(DIE_TEMP) / AtoDBitsPerVolt - DieTempIntercept) / DieTempSlope)
                     End If
 
                     ' Qcount is always read from the register, even in dummy mode.

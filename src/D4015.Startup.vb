@@ -88,14 +88,14 @@ Partial Public Class D4015
             ' The reply ends in four hex digits holding the INTVcc reading. A reply shorter than
             ' four characters throws here, and the Catch below ends Reload early.
             IntVccReading = IntVccReading.Substring(IntVccReading.Length - 4, 4)
-            If CUShort(Convert.ToUInt16(IntVccReading, 16)) < MinimumValidINT_VCC Then
+            If Convert.ToUInt16(IntVccReading, 16) < MinimumValidINT_VCC Then
                 BoardError = True
                 ' The reading is scaled as counts / 1024 * 5 volts. For example, a reply ending
                 ' "0200" is 512 counts, shown as 2.5 V.
                 MessageBox.Show("DC2039A demo board, " & SerialNumber & ", does not have any input voltage!  INTVcc = " & ((Convert.ToUInt16(IntVccReading, 16) / 1024) * 5).ToString & "V.  Please apply at least 5V to either Vin or V(BAT).", "DC2039 board not powered!", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' This loop has no timeout. It spins until the reading reaches
                 ' MinimumValidINT_VCC, and DoEvents keeps the form responsive while it waits.
-                While CUShort(Convert.ToUInt16(IntVccReading, 16)) < MinimumValidINT_VCC
+                While Convert.ToUInt16(IntVccReading, 16) < MinimumValidINT_VCC
                     IntVccReading = Strings.Right(TransceiveViaBulkTransfer("fZ"), 4)
                     Application.DoEvents()
                 End While

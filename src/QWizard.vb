@@ -209,7 +209,7 @@ Public Class QWizard
                     ' 500.
                     If ((Change + temp) >= 0) Then
                         Change += temp
-                        BatterymAHrTextBox.Text = CUInt(Change).ToString()
+                        BatterymAHrTextBox.Text = Change.ToString()
                     End If
                 End If
             End If
@@ -328,7 +328,7 @@ Public Class QWizard
                     e.Handled = True
                 Case Keys.End
                     If (Decimal.TryParse(BatterySoCTextBox.Text, temp) = True) Then
-                        Change = (100 - Convert.ToDouble(temp))
+                        Change = 100 - temp
                     Else
                         Change = 0
                         BatterySoCTextBox.Text = "100.0"
@@ -402,8 +402,7 @@ Public Class QWizard
     Private Sub BatterySoCTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles BatterySoCTextBox.Leave
         Try
 
-            Dim result As Decimal
-            result = 0
+            Dim result As Decimal = 0
             If (Decimal.TryParse(BatterySoCTextBox.Text, result) <> True) Then
                 BatterySoCTextBox.Text = Bossform.OldEstimatedSoCtextbox
             End If
@@ -420,7 +419,7 @@ Public Class QWizard
         Try
             ' Clamps to 0–100 and rounds to one decimal, e.g. 37.26 becomes "37.3" and 120 becomes
             ' "100.0".
-            BatterySoCTextBox.Text = Math.Round(Math.Max((Math.Min(Convert.ToDouble(CDec(BatterySoCTextBox.Text)), 100.0)), 0.0), 1).ToString("F1")
+            BatterySoCTextBox.Text = Math.Round(Math.Max((Math.Min(CDec(BatterySoCTextBox.Text), 100.0)), 0.0), 1).ToString("F1")
             Bossform.OldEstimatedSoCtextbox = BatterySoCTextBox.Text
             BatterySoCTextBox.SelectionLength = 0
         Catch ex As Exception
