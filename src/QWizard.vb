@@ -229,9 +229,9 @@ Public Class QWizard
 
     Private Sub BatterymAHrTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BatterymAHrTextBox.KeyPress
         Try
-            Dim allowed As String = Chr(8) & "0123456789"
-            ' Chr(8) is Backspace. Only it and digits get through, so no sign, separator or
-            ' decimal point can be typed.
+            Dim allowed As String = ChrW(Keys.Back) & "0123456789"
+            ' Only Backspace and digits get through, so no sign, separator or decimal point can
+            ' be typed.
             If (allowed.IndexOf(e.KeyChar) = -1) Then
                 e.Handled = True
             End If
@@ -382,10 +382,10 @@ Public Class QWizard
     Private Sub BatterySoCTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BatterySoCTextBox.KeyPress
         Try
 
-            Dim allowed As String = Chr(8) & "0123456789."
+            Dim allowed As String = ChrW(Keys.Back) & "0123456789."
             ' after a decimal don't allow another decimal
             If (BatterySoCTextBox.Text.IndexOf(".") <> -1) Then
-                allowed = Chr(8) & "0123456789"
+                allowed = ChrW(Keys.Back) & "0123456789"
             End If
 
             If (allowed.IndexOf(e.KeyChar) = -1) Then
