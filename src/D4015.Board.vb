@@ -281,8 +281,8 @@ Partial Public Class D4015
             If GetURegister(QCOUNT) <> PassedQcount Then SetRegister(QCOUNT, PassedQcount)
             If Q0EnableCheckBox.Checked And PassedQcount < LastQ0Value Then LastQ0Value = PassedQcount
             If Q100EnableCheckBox.Checked And PassedQcount > LastQ100Value Then LastQ100Value = PassedQcount
-            Q0DecimalTextBox.Text = LastQ0Value.ToString
-            Q100DecimalTextBox.Text = LastQ100Value.ToString
+            If Not Q0DecimalTextBox.Focused Then Q0DecimalTextBox.Text = LastQ0Value.ToString
+            If Not Q100DecimalTextBox.Focused Then Q100DecimalTextBox.Text = LastQ100Value.ToString
             QDecimalTextBox.Text = PassedQcount.ToString
             QHexTextBox.Text = PassedQcount.ToString("X4")
             LastQPercent = Round(Max(0D, Min(100D, (CDec(PassedQcount) - LastQ0Value) / Max(1, CInt(LastQ100Value) - LastQ0Value) * 100D)), 1)

@@ -54,6 +54,17 @@ Public Class SettingBoxTests
         Type(Board.QPercentTextBox, "25")
         Assert.Equal(11000US, Register(Board, "13"))
         Assert.Equal("25.0", Eval(Function() Board.QPercentTextBox.Text))
+        ' A poll pass leaves a mark that is being typed; Enter commits it and the percentage follows
+        Run(Sub()
+                Board.superTabControlPanel18.Enabled = True
+                Board.superTabControl2.SelectedTabIndex = 5
+                Board.Q0DecimalTextBox.Focus()
+                Board.Q0DecimalTextBox.Text = "2000"
+            End Sub)
+        Invoke(Board, "UpdateCouloumbCounter", Register(Board, "13"))
+        Assert.Equal("2000", Eval(Function() Board.Q0DecimalTextBox.Text))
+        Raise(Board.Q0DecimalTextBox, "KeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.Equal("23.1", Eval(Function() Board.QPercentTextBox.Text))
     End Sub
 
     <Fact>
